@@ -1,0 +1,569 @@
+Partial Public Class Main
+    Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
+
+    Dim DroppedDown As Boolean
+
+    Private Sub nudOutlineSize1_2_ValueChanged(sender As Object, e As EventArgs) Handles nudOutlineSize1_2.ValueChanged
+        ' Changes made before FormIsLoaded is set are ignored, so setting initial control values
+        ' does not trigger a redraw.
+        If FormIsLoaded Then
+            ' Mutiply the outline3 sizes by 2 since the values were divided to allow aliasing of the lines in the logo style.
+            FontOutlineSize1_2 = nudOutlineSize1_2.Value * 2
+            ' Outline 2 is stored as a running total that includes outline 1, so it must be
+            ' recomputed after FontOutlineSize1_2. For example, control values 1.5 and 2 give 3
+            ' and 2*2+3 = 7.
+            FontOutlineSize2_2 = (nudOutlineSize2_2.Value * 2) + FontOutlineSize1_2
+            makeText2()
+            LogoStyle()
+        End If
+    End Sub
+
+    Private Sub nudOutlineSize2_2_ValueChanged(sender As Object, e As EventArgs) Handles nudOutlineSize2_2.ValueChanged
+        If FormIsLoaded Then
+            ' Mutiply the outline3 sizes by 2 since the values were divided to allow aliasing of the lines in the logo style.
+            FontOutlineSize2_2 = (nudOutlineSize2_2.Value * 2) + FontOutlineSize1_2
+            makeText2()
+            LogoStyle()
+        End If
+    End Sub
+
+    ' Used to call a Style preview based on the current eyedroppers selected color
+    Private Sub GEyeDropper3_SelectedColorChanged(sender As Object, CurrColor As Color) Handles GEyeDropper3.SelectedColorChanged
+        If FormIsLoaded Then
+            ColorComboBox3.SelectedColor = CurrColor
+            ' selTextColors selects 1 text, 2 outline 1 or 3 outline 2. Any other value changes no
+            ' colour, but the preview is still rebuilt.
+            Select Case selTextColors
+                Case 1
+                    c3 = CurrColor
+                    Color3 = GetHexCode(CurrColor)
+                    panEyedropperL3.BackColor = CurrColor
+                    ColorComboBox3.Text = "Text Color"
+                Case 2
+                    c4 = CurrColor
+                    Color4 = GetHexCode(CurrColor)
+                    panEyedropperL4.BackColor = CurrColor
+                    ColorComboBox3.Text = "Outline 1 Color"
+                Case 3
+                    c5 = CurrColor
+                    Color5 = GetHexCode(CurrColor)
+                    panEyedropperL5.BackColor = CurrColor
+                    ColorComboBox3.Text = "Outline 2 Color"
+            End Select
+            makeText()
+            LogoStyle()
+        End If
+    End Sub
+
+    Private Sub chkTextColor_CheckedChanged(sender As Object, e As EventArgs) Handles chkTextColor.CheckedChanged
+        ' The slot must be chosen before SelectedColor is set. Any SelectedColorChanged raised by
+        ' that assignment then writes to this slot and not to the previous one.
+        selTextColors = 1
+        ColorComboBox3.SelectedColor = c3
+        panEyedropperL3.BackColor = c3
+        ColorComboBox3.Text = "Text Color"
+    End Sub
+
+    Private Sub chkOutline1Color_CheckedChanged(sender As Object, e As EventArgs) Handles chkOutline1Color.CheckedChanged
+        ' The slot is set before SelectedColor for the same reason as in
+        ' chkTextColor_CheckedChanged.
+        selTextColors = 2
+        ColorComboBox3.SelectedColor = c4
+        panEyedropperL4.BackColor = c4
+        ColorComboBox3.Text = "Outline 1 Color"
+    End Sub
+
+    Private Sub chkOutline2Color_CheckedChanged(sender As Object, e As EventArgs) Handles chkOutline2Color.CheckedChanged
+        ' The slot is set before SelectedColor for the same reason as in
+        ' chkTextColor_CheckedChanged.
+        selTextColors = 3
+        ColorComboBox3.SelectedColor = c5
+        panEyedropperL5.BackColor = c5
+        ColorComboBox3.Text = "Outline 2 Color"
+    End Sub
+
+    ' Used to stop a repeated drop down when the same button is click as an open combo box
+    Private Sub ColorComboBox3_Click(sender As Object, e As EventArgs) Handles ColorComboBox3.Click
+        ' DroppedDown is shared with ColorComboBox5. A click on one button while the other's flag
+        ' is set only clears the flag and does not open the drop-down.
+        If DroppedDown Then
+            DroppedDown = False
+        Else
+            ColorComboBox3.PerformDropDown()
+            DroppedDown = True
+        End If
+    End Sub
+
+    Private Sub ColorComboBox3_SelectedColorChanged(sender As Object, e As ComponentFactory.Krypton.Toolkit.ColorEventArgs) Handles ColorComboBox3.SelectedColorChanged
+        If FormIsLoaded Then
+            Select Case selTextColors
+                Case 1
+                    c3 = ColorComboBox3.SelectedColor
+                    Color3 = GetHexCode(ColorComboBox3.SelectedColor)
+                    panEyedropperL3.BackColor = ColorComboBox3.SelectedColor
+                    ColorComboBox3.Text = "Text Color"
+                Case 2
+                    c4 = ColorComboBox3.SelectedColor
+                    Color4 = GetHexCode(ColorComboBox3.SelectedColor)
+                    panEyedropperL4.BackColor = ColorComboBox3.SelectedColor
+                    ColorComboBox3.Text = "Outline 1 Color"
+                Case 3
+                    c5 = ColorComboBox3.SelectedColor
+                    Color5 = GetHexCode(ColorComboBox3.SelectedColor)
+                    panEyedropperL5.BackColor = ColorComboBox3.SelectedColor
+                    ColorComboBox3.Text = "Outline 2 Color"
+            End Select
+            makeText()
+            LogoStyle()
+
+            ' Clearing the flag after a pick lets the next click open the drop-down again.
+            DroppedDown = False
+        End If
+    End Sub
+
+    Private Sub GEyeDropper5_SelectedColorChanged(sender As Object, CurrColor As Color) Handles GEyeDropper5.SelectedColorChanged
+        If FormIsLoaded Then
+            ColorComboBox5.SelectedColor = CurrColor
+            Select Case selTextColors2
+                Case 1
+                    c7 = CurrColor
+                    Color7 = GetHexCode(CurrColor)
+                    panEyedropperL7.BackColor = CurrColor
+                    ColorComboBox5.Text = "Text Color"
+                Case 2
+                    c8 = CurrColor
+                    Color8 = GetHexCode(CurrColor)
+                    panEyedropperL8.BackColor = CurrColor
+                    ColorComboBox5.Text = "Outline 1 Color"
+                Case 3
+                    c9 = CurrColor
+                    Color9 = GetHexCode(CurrColor)
+                    panEyedropperL9.BackColor = CurrColor
+                    ColorComboBox5.Text = "Outline 2 Color"
+            End Select
+            makeText2()
+            LogoStyle()
+        End If
+    End Sub
+
+    Private Sub chkTextColor2_CheckedChanged(sender As Object, e As EventArgs) Handles chkTextColor2.CheckedChanged
+        ' The slot must be chosen before SelectedColor is set, so any SelectedColorChanged raised
+        ' by it updates c7 to c9 for this slot.
+        selTextColors2 = 1
+        ColorComboBox5.SelectedColor = c7
+        panEyedropperL7.BackColor = c7
+        ColorComboBox5.Text = "Text Color"
+    End Sub
+
+    Private Sub chkOutline1Color2_CheckedChanged(sender As Object, e As EventArgs) Handles chkOutline1Color2.CheckedChanged
+        selTextColors2 = 2
+        ColorComboBox5.SelectedColor = c8
+        panEyedropperL8.BackColor = c8
+        ColorComboBox5.Text = "Outline 1 Color"
+    End Sub
+
+    Private Sub chkOutline2Color2_CheckedChanged(sender As Object, e As EventArgs) Handles chkOutline2Color2.CheckedChanged
+        selTextColors2 = 3
+        ColorComboBox5.SelectedColor = c9
+        panEyedropperL9.BackColor = c9
+        ColorComboBox5.Text = "Outline 2 Color"
+    End Sub
+
+    ' Used to stop a repeated drop down when the same button is click as an open combo box
+    Private Sub ColorComboBox5_Click(sender As Object, e As EventArgs) Handles ColorComboBox5.Click
+        If DroppedDown Then
+            DroppedDown = False
+        Else
+            ColorComboBox5.PerformDropDown()
+            DroppedDown = True
+        End If
+    End Sub
+
+    Private Sub ColorComboBox5_SelectedColorChanged(sender As Object, e As ComponentFactory.Krypton.Toolkit.ColorEventArgs) Handles ColorComboBox5.SelectedColorChanged
+        If FormIsLoaded Then
+            Select Case selTextColors2
+                Case 1
+                    c7 = ColorComboBox5.SelectedColor
+                    Color7 = GetHexCode(ColorComboBox5.SelectedColor)
+                    panEyedropperL7.BackColor = ColorComboBox5.SelectedColor
+                    ColorComboBox5.Text = "Text Color"
+                Case 2
+                    c8 = ColorComboBox5.SelectedColor
+                    Color8 = GetHexCode(ColorComboBox5.SelectedColor)
+                    panEyedropperL8.BackColor = ColorComboBox5.SelectedColor
+                    ColorComboBox5.Text = "Outline 1 Color"
+                Case 3
+                    c9 = ColorComboBox5.SelectedColor
+                    Color9 = GetHexCode(ColorComboBox5.SelectedColor)
+                    panEyedropperL9.BackColor = ColorComboBox5.SelectedColor
+                    ColorComboBox5.Text = "Outline 2 Color"
+            End Select
+            makeText2()
+            LogoStyle()
+
+            DroppedDown = False
+        End If
+    End Sub
+
+    Private Sub nudRadians1_ValueChanged(sender As Object, e As EventArgs) Handles nudRadians1.ValueChanged
+        ' Unlike the outline and colour handlers, these are not guarded by FormIsLoaded and also
+        ' run while initial values are being set.
+        LogoStyle()
+    End Sub
+
+    Private Sub nudDiameter1_ValueChanged(sender As Object, e As EventArgs) Handles nudDiameter1.ValueChanged
+        LogoStyle()
+    End Sub
+
+    Private Sub nudRadians2_ValueChanged(sender As Object, e As EventArgs) Handles nudRadians2.ValueChanged
+        LogoStyle()
+    End Sub
+
+    Private Sub nudDiameter2_ValueChanged(sender As Object, e As EventArgs) Handles nudDiameter2.ValueChanged
+        LogoStyle()
+    End Sub
+
+    Private Sub chkTextOnTop_CheckedChanged(sender As Object, e As EventArgs) Handles chkTextOnTop.CheckedChanged
+        LogoStyle()
+    End Sub
+
+    ''' <summary>
+    ''' Clamps a proposed top-left position so the moving rectangle stays inside the container and
+    ''' returns the position to use. A control's Bounds.Left equals Location.X, so each limit
+    ''' reduces to 0 through container.Width or Height. Rectangle is a value type, so setting
+    ''' objMoving here never changes the caller's copy.
+    ''' </summary>
+    Private Function moveIsInBounds(futurePosition As Point, objMoving As Rectangle, container As PictureBox) As Point
+
+        ' The four corner cases are checked first because the edge chain below uses ElseIf and
+        ' fixes only one axis. Without them, a move past the left and bottom edges would clamp X
+        ' and leave Y outside. For example, with a 200x100 container, a 50x40 object and a
+        ' proposed (-10, 80), this returns (0, 60).
+        If futurePosition.X < container.Bounds.Left - container.Location.X Then
+            If futurePosition.Y < container.Bounds.Top - container.Location.Y Then
+                objMoving.X = container.Bounds.Left - container.Location.X
+                objMoving.Y = container.Bounds.Top - container.Location.Y
+                Return New Point(objMoving.X, objMoving.Y)
+            End If
+        End If
+
+        If futurePosition.X < container.Bounds.Left - container.Location.X Then
+            If futurePosition.Y + objMoving.Height > container.Bounds.Bottom - container.Location.Y Then
+                objMoving.X = container.Bounds.Left - container.Location.X
+                objMoving.Y = container.Bounds.Bottom - container.Location.Y - objMoving.Height
+                Return New Point(objMoving.X, objMoving.Y)
+            End If
+        End If
+
+        If futurePosition.Y < container.Bounds.Top - container.Location.Y Then
+            If futurePosition.X + objMoving.Width > container.Bounds.Right - container.Location.X Then
+                objMoving.X = container.Bounds.Right - container.Location.X - objMoving.Width
+                objMoving.Y = container.Bounds.Top - container.Location.Y
+                Return New Point(objMoving.X, objMoving.Y)
+            End If
+        End If
+
+        If futurePosition.Y + objMoving.Height > container.Bounds.Bottom - container.Location.Y Then
+            If futurePosition.X + objMoving.Width > container.Bounds.Right - container.Location.X Then
+                objMoving.X = container.Bounds.Right - container.Location.X - objMoving.Width
+                objMoving.Y = container.Bounds.Bottom - container.Location.Y - objMoving.Height
+                Return New Point(objMoving.X, objMoving.Y)
+            End If
+        End If
+
+        ' At most one edge is crossed here, so only that axis is clamped and the other keeps the
+        ' proposed value.
+        If futurePosition.X < container.Bounds.Left - container.Location.X Then
+            objMoving.X = container.Bounds.Left - container.Location.X
+            objMoving.Y = futurePosition.Y
+        ElseIf futurePosition.X + objMoving.Width > container.Bounds.Right - container.Location.X Then
+            objMoving.X = container.Bounds.Right - container.Location.X - objMoving.Width
+            objMoving.Y = futurePosition.Y
+        ElseIf futurePosition.Y < container.Bounds.Top - container.Location.Y Then
+            objMoving.X = futurePosition.X
+            objMoving.Y = container.Bounds.Top - container.Location.Y
+        ElseIf futurePosition.Y + objMoving.Height > container.Bounds.Bottom - container.Location.Y Then
+            objMoving.X = futurePosition.X
+            objMoving.Y = container.Bounds.Bottom - container.Location.Y - objMoving.Height
+        Else
+            objMoving.X = futurePosition.X
+            objMoving.Y = futurePosition.Y
+        End If
+        Return New Point(objMoving.X, objMoving.Y)
+    End Function
+End Class
+
+
+Module modFileIO
+
+    Public fileDialog As New FolderBrowserDialog
+
+    ' Used to store path for the user options
+    Public MyDocumentsPath As String
+    Public SelectedFolder As String
+    Public SelectedFolderOption As String
+    Public SelectedSaveFolder As String
+    Public SelectedSaveFolderOption As String
+    Public CompletePath As String
+    Public OriginalLogoName As String
+    Public NewLogoName As String
+    Public TempLogoName As String
+    Public isIMG As Boolean
+
+    ' Used to set and start the initial output settings when executing this program
+    Public Color1 As String
+    Public Color2 As String
+    Public Color3 As String
+    Public Color4 As String
+    Public Color5 As String
+    Public Color6 As String
+    Public Color7 As String
+    Public Color8 As String
+    Public Color9 As String
+
+    Public c1 As Color = Color.FromArgb(99, 108, 135)  ' Start Color
+    Public c2 As Color = Color.FromArgb(173, 0, 9)     ' Stop Color
+    Public c3 As Color = Color.FromArgb(6, 16, 28)     ' Text Color
+    Public c4 As Color = Color.FromArgb(72, 79, 98)    ' Outline1 Color
+    Public c5 As Color = Color.FromArgb(255, 255, 255) ' Outline2 Color
+    Public c6 As Color = Color.FromArgb(108, 0, 5)     ' Text Background Color
+    Public c7 As Color = Color.FromArgb(6, 16, 28)     ' Text2 Color
+    Public c8 As Color = Color.FromArgb(72, 79, 98)    ' Outline1_2 Color
+    Public c9 As Color = Color.FromArgb(255, 255, 255) ' Outline2_2 Color
+
+    ' Used to select the border style and shape
+    Public i As Integer
+    Public style As Integer
+    Public border As Integer
+    Public shape As Integer
+
+    Public selTextColors As Byte = 1
+    Public selTextColors2 As Byte = 1
+
+    Public ConfirmExit As Boolean = True
+    Public AutoUpdateOn As Boolean = True
+
+    Sub setDefaultFolder()
+        ' The paths end with a backslash because file names are appended by plain concatenation,
+        ' as in MyDocumentsPath & "olccfb.xml".
+        MyDocumentsPath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\elrelor Software\Pickoff\"
+        SelectedFolder = MyDocumentsPath & "Logos" & "\"
+        ' The Option copies hold the folders that setOptions writes, while SelectedFolder may
+        ' later change.
+        SelectedFolderOption = SelectedFolder
+        If Not IO.Directory.Exists(SelectedFolder) Then
+            ' CreateDirectory also creates any missing parent folders.
+            IO.Directory.CreateDirectory(MyDocumentsPath & "Logos" & "\")
+        End If
+
+        SelectedSaveFolder = MyDocumentsPath & "Renamed Logos" & "\"
+        SelectedSaveFolderOption = SelectedSaveFolder
+        If Not IO.Directory.Exists(SelectedSaveFolder) Then
+            IO.Directory.CreateDirectory(MyDocumentsPath & "Renamed Logos" & "\")
+        End If
+    End Sub
+
+    Sub getSelectedFolder()
+        fileDialog.ShowNewFolderButton = False
+        If fileDialog.ShowDialog() = DialogResult.OK Then
+            ' The trailing backslash is needed for the concatenation in readLogoFolder.
+            ' SelectedFolderOption, which setOptions writes, is not changed here.
+            SelectedFolder = fileDialog.SelectedPath & "\"
+            readLogoFolder()
+            ' Main here is the default form instance, so only that instance is updated.
+            Main.SetAllControls()
+        End If
+    End Sub
+
+    Sub setOptions()
+        Dim objXmlWriterSettings As New Xml.XmlWriterSettings
+
+        objXmlWriterSettings.Indent = True
+
+        Dim objXmlWriter As Xml.XmlWriter = Xml.XmlWriter.Create(MyDocumentsPath & "olccfb.xml", objXmlWriterSettings)
+
+        With objXmlWriter
+
+            .WriteStartDocument()
+
+            .WriteComment("XML Database.")
+
+            .WriteStartElement("Data")
+
+            .WriteStartElement("Options")
+
+            .WriteStartElement("Selected_Folder")
+            .WriteString(SelectedFolderOption)
+            .WriteEndElement()
+
+            .WriteStartElement("Save_Folder")
+            .WriteString(SelectedSaveFolderOption)
+            .WriteEndElement()
+
+            .WriteStartElement("Confirm_Exit")
+            ' The Boolean is written as "True" or "False", which CBool in getOptions reads back.
+            .WriteString(ConfirmExit)
+            .WriteEndElement()
+
+            .WriteStartElement("AutoUpdateOn")
+            .WriteString(AutoUpdateOn)
+            .WriteEndElement()
+
+            .WriteEndElement()
+
+            ' WriteEndDocument also closes the still-open Data element.
+            .WriteEndDocument()
+
+            ' Close flushes the writer; without it the file can be left incomplete.
+            .Close()
+
+        End With
+
+    End Sub
+
+    Sub getOptions()
+        ' Check current working folder and load the image collection 
+        If System.IO.File.Exists(MyDocumentsPath & "olccfb.xml") Then
+            Using objXmlReader As Xml.XmlTextReader = New Xml.XmlTextReader(MyDocumentsPath & "olccfb.xml")
+                ' With no resolver, external DTDs and entities in the file are not fetched.
+                objXmlReader.XmlResolver = Nothing
+
+                While (objXmlReader.Read())
+                    Select Case objXmlReader.NodeType
+
+                        Case Xml.XmlNodeType.Element
+                            If objXmlReader.Name = "Selected_Folder" Then
+                                ' ReadInnerXml moves the reader past this element, so the next
+                                ' Read continues after it.
+                                SelectedFolderOption = (objXmlReader.ReadInnerXml.ToString)
+                                SelectedFolder = SelectedFolderOption
+                            End If
+
+                            If objXmlReader.Name = "Save_Folder" Then
+                                SelectedSaveFolderOption = (objXmlReader.ReadInnerXml.ToString)
+                                SelectedSaveFolder = SelectedSaveFolderOption
+                            End If
+
+                            If objXmlReader.Name = "Confirm_Exit" Then
+                                ' CBool accepts "True", "False" or numeric text; any other text
+                                ' makes it throw.
+                                ConfirmExit = CBool(objXmlReader.ReadInnerXml.ToString)
+                            End If
+
+                            If objXmlReader.Name = "AutoUpdateOn" Then
+                                AutoUpdateOn = CBool(objXmlReader.ReadInnerXml.ToString)
+                            End If
+
+                    End Select
+                End While
+            End Using
+        End If
+
+        ' This runs whether or not the options file exists. Without the file, the folder set
+        ' earlier is used.
+        readLogoFolder()
+
+    End Sub
+
+    ' Used to Check if the folder exists, when it does the found logo files will be loaded
+    Sub readLogoFolder()
+        ' If the folder does not exist, nothing is cleared and the current list stays as it is.
+        If IO.Directory.Exists(SelectedFolder) Then
+            Try
+
+                ' All four GetFiles calls always run, because And does not short-circuit. If none
+                ' of them finds an image, the built-in picture is shown and the list is emptied.
+                If System.IO.Directory.GetFiles(SelectedFolder.ToString.ToLower(), "*.png").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder.ToString.ToLower(), "*.jpg").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder.ToString.ToLower(), "*.gif").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder.ToString.ToLower(), "*.bmp").Length = 0 Then
+                    originalLogo1 = My.Resources.Pickoff
+
+                    ' Both variables refer to the same Bitmap at this point.
+                    originalLogo1Save = originalLogo1
+                    scaleImage(originalLogo1Save, 0)
+
+                    Main.pbOriginalLogo.Image = CType(originalLogo1Save, Image)
+
+                    If fromImage Then
+                        originalLogo1 = TrimBitmap(originalLogo1)
+                        scaleImage(originalLogo1, 1)
+                    End If
+
+                    Main.ListView1.Clear()
+                    Exit Sub
+                End If
+
+                ' Create a new directory object and use it to get each file
+                Dim di As New IO.DirectoryInfo(SelectedFolder)
+                Dim x As Integer = 0
+
+                ' This will allow only those with the selected file extensions to be imported
+                Dim fileInfos = di.GetFiles().Where(Function(fi) fi.Extension.ToString.ToLower = ".png" OrElse fi.Extension.ToString.ToLower = ".jpg" OrElse fi.Extension.ToString.ToLower = ".gif" OrElse fi.Extension.ToString.ToLower = ".bmp").ToArray
+
+                ' Clear the listview within the Main Form of any items
+                ' This is only required when you want to repopulate the listview control. 
+                Main.ListView1.Items.Clear()
+                ' Clear the imagelist if necessary to repopulate the listview
+                Main.ImageList1.Images.Clear()
+
+                ' Starts the status strip progressbar
+                Main.ToolStripProgressBar1.Maximum = fileInfos.Count
+                Main.ToolStripProgressBar1.Visible = True
+
+                ' Write the new output folder to the status strip
+                Main.ToolStripStatusLabel3.Text = "Selected Folder: " & SelectedFolder
+
+                ' Let's begin listing our files.
+                Main.ListView1.BeginUpdate()
+
+                ' This will get, resize, and store the images within the listview and image list control
+                For Each fi As IO.FileInfo In fileInfos
+                    ' The loop index x is the position in ImageList1, which was cleared above, so
+                    ' each item's image index matches its thumbnail. Thumbnails are forced to
+                    ' 68x68 whatever the source aspect ratio.
+                    Dim LogoImage As Image = Image.FromFile(SelectedFolder & fi.Name).GetThumbnailImage(68, 68, Nothing, Nothing)
+                    Main.ImageList1.Images.Add(LogoImage)
+                    Main.ListView1.Items.Add(fi.Name, x)
+                    x += 1
+
+                    ' Update the status strip
+                    Main.ToolStripProgressBar1.Value = x
+                    Main.ToolStripStatusLabel2.Text = CStr(x) & " of " & CStr(fileInfos.Length) & " Images"
+                    ' The loop runs on the UI thread without pumping messages, so the status strip
+                    ' is repainted here by hand.
+                    Main.StatusStrip1.Refresh()
+
+                Next
+
+                ' Ok done. Turn screen updating back on.
+                Main.ListView1.EndUpdate()
+
+                ' Hides the status strip imagelist item
+                Main.ToolStripProgressBar1.Visible = False
+                ' Resetting the value keeps the next load from starting partly filled.
+                Main.ToolStripProgressBar1.Value = 0
+
+            Catch ex As Exception
+                ' Something is wrong at this point (folder not valid?)
+                MsgBox(ex.Message)
+            End Try
+        End If
+
+    End Sub
+
+    Sub GetInitialLogoInfo()
+        OriginalLogoName = "Elrelors Pickoff"
+        CompletePath = SelectedFolder & OriginalLogoName
+        TempLogoName = OriginalLogoName
+        ' Spaces become underscores, so "a b" becomes "a_b".
+        NewLogoName = TempLogoName.Replace(" ", "_")
+        originalLogo1 = My.Resources.Elrelors_Pickoff
+        originalLogo1 = TrimBitmap(originalLogo1)
+        ' Both variables refer to the same Bitmap until scaleImage is called.
+        originalLogo1Save = originalLogo1
+        scaleImage(originalLogo1, 1)
+        scaleImage(originalLogo1Save, 0)
+        ' This runs after both scaleImage calls, so the slider takes the larger of newWidth and
+        ' newHeight as they stand at that point.
+        Main.Slider1.Value = Math.Max(newWidth, newHeight)
+    End Sub
+
+End Module
