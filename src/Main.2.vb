@@ -50,6 +50,18 @@ Partial Public Class Main
 
     End Sub
 
+    Private Sub Main_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+
+        ' The handlers that wait for FormIsLoaded act from here on.
+        FormIsLoaded = True
+
+        ' The automatic check reports only when an update is found.
+        If AutoUpdateOn Then
+            AutoUpdater.Start("https://updates.example/s/Pickoff_cast.xml")
+        End If
+
+    End Sub
+
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         ' Only closes started by the user are confirmed; closes from Windows shutdown or code skip
@@ -64,7 +76,7 @@ Partial Public Class Main
             ' value is 32.
             KryptonTaskDialog.Icon = CType(System.Enum.Parse(GetType(System.Windows.Forms.MessageBoxIcon), CStr(32)), System.Windows.Forms.MessageBoxIcon)
             KryptonTaskDialog.CheckboxText = "Don't ask me this again."
-            KryptonTaskDialog.CommonButtons = TaskDialogButtons.No Or TaskDialogButtons.Cancel
+            KryptonTaskDialog.CommonButtons = TaskDialogButtons.Yes Or TaskDialogButtons.No
 
             'Show the dialog and store the result.
             Dim krr As Integer = KryptonTaskDialog.ShowDialog(Me)

@@ -522,7 +522,7 @@ Partial Public Class Main
 
     Private Sub getStraightText()
         Dim path As GraphicsPath = New GraphicsPath() 'Straight Text
-        Dim textPath As New TextOnPath 'Straight text
+        Dim textPath As New TextOnPath(FontOutlineSize1, FontOutlineSize2) 'Straight text
         ' One extra character's worth of length keeps the path longer than the text.
         Dim addLength As Integer = Text1.Length + 1
 
@@ -561,7 +561,7 @@ Partial Public Class Main
     ''' </summary>
     Private Sub getAngledText()
         Dim path As GraphicsPath = New GraphicsPath() 'Straight Text
-        Dim textPath As New TextOnPath 'Straight text
+        Dim textPath As New TextOnPath(FontOutlineSize1, FontOutlineSize2) 'Straight text
         Dim addLength As Integer = Text1.Length + 1
 
         path.AddLine(New Point(1, 75), New Point(150 * addLength, 75)) 'Straight text

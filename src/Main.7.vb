@@ -8,7 +8,7 @@ Partial Public Class Main
         'Create graphic path
         Dim myGraphicsPath As New System.Drawing.Drawing2D.GraphicsPath
         'Create instance of TextOnPath
-        Dim myTextOnPath As New TextOnPath
+        Dim myTextOnPath As New TextOnPath(FontOutlineSize1, FontOutlineSize2)
         ' The path grows with the text length. The +1 keeps it non-zero for empty text. For
         ' example, "LOGO" gives 5, so the ends are at y=410 and the middle points at y=315, and
         ' the curve bows upward.
@@ -95,7 +95,7 @@ Partial Public Class Main
         'Create graphic path
         Dim myGraphicsPath As New System.Drawing.Drawing2D.GraphicsPath
         'Create instance of TextOnPath
-        Dim myTextOnPath As New TextOnPath
+        Dim myTextOnPath As New TextOnPath(FontOutlineSize1_2, FontOutlineSize2_2)
         Dim len As Integer = Text2.Length + 1
         ' The line is 150 px per character plus one. For example, "ABC" runs from x=1 to x=600 at
         ' y=75.
@@ -134,7 +134,7 @@ Partial Public Class Main
         'Create graphic path
         Dim myGraphicsPath As New System.Drawing.Drawing2D.GraphicsPath
         'Create instance of TextOnPath
-        Dim myTextOnPath As New TextOnPath
+        Dim myTextOnPath As New TextOnPath(FontOutlineSize1_2, FontOutlineSize2_2)
         Dim len As Integer = Text2.Length + 1
         myGraphicsPath.AddLine(New Point(1, 75), New Point(150 * len, 75))
         'Set path data (Get PathData property from GraphicsPath instance)
@@ -174,7 +174,7 @@ Partial Public Class Main
         'Create graphic path
         Dim myGraphicsPath As New System.Drawing.Drawing2D.GraphicsPath
         'Create instance of TextOnPath
-        Dim myTextOnPath As New TextOnPath
+        Dim myTextOnPath As New TextOnPath(FontOutlineSize1_2, FontOutlineSize2_2)
         Dim len As Integer = Text2.Length + 1
         Dim p0 As PointF
         Dim p1 As PointF

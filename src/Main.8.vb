@@ -1,8 +1,6 @@
 Partial Public Class Main
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    Dim DroppedDown As Boolean
-
     Private Sub nudOutlineSize1_2_ValueChanged(sender As Object, e As EventArgs) Handles nudOutlineSize1_2.ValueChanged
         ' Changes made before FormIsLoaded is set are ignored, so setting initial control values
         ' does not trigger a redraw.
@@ -473,7 +471,7 @@ Module modFileIO
 
                 ' All four GetFiles calls always run, because And does not short-circuit. If none
                 ' of them finds an image, the built-in picture is shown and the list is emptied.
-                If System.IO.Directory.GetFiles(SelectedFolder.ToString.ToLower(), "*.png").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder.ToString.ToLower(), "*.jpg").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder.ToString.ToLower(), "*.gif").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder.ToString.ToLower(), "*.bmp").Length = 0 Then
+                If System.IO.Directory.GetFiles(SelectedFolder.ToString, "*.png").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder.ToString, "*.jpg").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder.ToString, "*.gif").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder.ToString, "*.bmp").Length = 0 Then
                     originalLogo1 = My.Resources.Pickoff
 
                     ' Both variables refer to the same Bitmap at this point.
@@ -519,7 +517,7 @@ Module modFileIO
                     ' The loop index x is the position in ImageList1, which was cleared above, so
                     ' each item's image index matches its thumbnail. Thumbnails are forced to
                     ' 68x68 whatever the source aspect ratio.
-                    Dim LogoImage As Image = Image.FromFile(SelectedFolder & fi.Name).GetThumbnailImage(68, 68, Nothing, Nothing)
+                    Dim LogoImage As Image = Image.FromFile(fi.FullName).GetThumbnailImage(68, 68, Nothing, Nothing)
                     Main.ImageList1.Images.Add(LogoImage)
                     Main.ListView1.Items.Add(fi.Name, x)
                     x += 1
@@ -555,7 +553,7 @@ Module modFileIO
         TempLogoName = OriginalLogoName
         ' Spaces become underscores, so "a b" becomes "a_b".
         NewLogoName = TempLogoName.Replace(" ", "_")
-        originalLogo1 = My.Resources.Elrelors_Pickoff
+        originalLogo1 = My.Resources.Calnoren_Pickoff
         originalLogo1 = TrimBitmap(originalLogo1)
         ' Both variables refer to the same Bitmap until scaleImage is called.
         originalLogo1Save = originalLogo1
@@ -564,6 +562,23 @@ Module modFileIO
         ' This runs after both scaleImage calls, so the slider takes the larger of newWidth and
         ' newHeight as they stand at that point.
         Main.Slider1.Value = Math.Max(newWidth, newHeight)
+    End Sub
+
+    ' Loads the logo picked in the list, as GetInitialLogoInfo and btnLoadImage_Click do for theirs.
+    Sub GetLogoInfo()
+        i = Main.ListView1.SelectedItems(0).Index
+        OriginalLogoName = Main.ListView1.SelectedItems(0).Text
+        CompletePath = SelectedFolder & OriginalLogoName
+        TempLogoName = IO.Path.GetFileNameWithoutExtension(OriginalLogoName)
+        NewLogoName = TempLogoName.Replace(" ", "_")
+        ' The picture is copied out of the stream, so the file is not kept locked.
+        Using logoFile As IO.Stream = IO.File.OpenRead(CompletePath)
+            originalLogo1 = New Bitmap(Image.FromStream(logoFile))
+        End Using
+        originalLogo1 = TrimBitmap(originalLogo1)
+        originalLogo1Save = originalLogo1
+        scaleImage(originalLogo1, 1)
+        scaleImage(originalLogo1Save, 0)
     End Sub
 
 End Module

@@ -8,11 +8,11 @@ Imports System.Runtime.InteropServices
 Module ResizeModule
     Public selFontStyle As FontStyle
     Public selFontStyle2 As FontStyle
-    Public selFontSize As Single
-    Public selFont As Font
-    Public selFont2 As Font
-    Public selTextPath As Byte
-    Public selTextPath2 As Byte
+    Public selFontSize As Single = 24
+    Public selFont As Font = New Font("Courier New", selFontSize, selFontStyle, GraphicsUnit.Pixel)
+    Public selFont2 As Font = New Font("Courier New", selFontSize, selFontStyle2, GraphicsUnit.Pixel)
+    Public selTextPath As Byte = 1
+    Public selTextPath2 As Byte = 1
     Public selTextAngle As Single
     Public selTextAngle2 As Single
     Public FontOutlineSize1 As Byte
@@ -86,8 +86,8 @@ Module ResizeModule
 
     Public oBitmap As Bitmap
 
-    Public ElipticalTextHeightTop As Integer
-    Public ElipticalTextHeightBottom As Integer
+    Public ElipticalTextHeightTop As Integer = 24
+    Public ElipticalTextHeightBottom As Integer = 24
 
     Public originalLogo1Save As Bitmap
     Public curLogoSave As Bitmap
@@ -107,6 +107,60 @@ Module ResizeModule
     Public curLogo5 As Bitmap
     Public curLogo6 As Bitmap
     Public curLogo7 As Bitmap
+
+
+    ''' <summary>
+    ''' Fits a picture into the size set for its slot and keeps the result and its rectangle in that
+    ''' slot's fields: 0 the original-logo preview, 1 the logo image layer, 2 to 4 the first text
+    ''' (straight, angled, curved) and 5 to 7 the second. Angled text (3 and 6) is turned first.
+    ''' </summary>
+    Public Sub scaleImage(ByVal source As Bitmap, ByVal slot As Integer)
+        Select Case slot
+            Case 0
+                fitImage(source, 150, newWidthSave, newHeightSave, newSaveX, newSaveY, bmpSaveW, bmpSaveH, logoLocationSave, curLogoSave)
+            Case 1
+                fitImage(source, 120, newWidth, newHeight, newX, newY, bmpW, bmpH, logoLocation, curLogo)
+            Case 2
+                fitImage(source, 120, newWidth2, newHeight2, newX2, newY2, bmpW2, bmpH2, logoLocation2, curLogo2)
+            Case 3
+                fitImage(RotateImage(source, selTextAngle), 120, newWidth3, newHeight3, newX3, newY3, bmpW3, bmpH3, logoLocation3, curLogo3)
+            Case 4
+                fitImage(source, 120, newWidth4, newHeight4, newX4, newY4, bmpW4, bmpH4, logoLocation4, curLogo4)
+            Case 5
+                fitImage(source, 120, newWidth5, newHeight5, newX5, newY5, bmpW5, bmpH5, logoLocation5, curLogo5)
+            Case 6
+                fitImage(RotateImage(source, selTextAngle2), 120, newWidth6, newHeight6, newX6, newY6, bmpW6, bmpH6, logoLocation6, curLogo6)
+            Case 7
+                fitImage(source, 120, newWidth7, newHeight7, newX7, newY7, bmpW7, bmpH7, logoLocation7, curLogo7)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Scales source to fit newW by newH with its proportions kept (a size still 0 takes
+    ''' startSize), so the larger side equals that size: 300x100 in 120 gives 120x40. The rectangle
+    ''' keeps the item's centre where it was, or the canvas centre (75, 75) the first time.
+    ''' </summary>
+    Private Sub fitImage(ByVal source As Bitmap, ByVal startSize As Integer, ByRef newW As Integer, ByRef newH As Integer, ByRef x As Integer, ByRef y As Integer, ByRef w As Integer, ByRef h As Integer, ByRef location As Rectangle, ByRef scaled As Bitmap)
+        If newW = 0 OrElse newH = 0 Then
+            newW = startSize
+            newH = startSize
+        End If
+        Dim ratio As Double = Math.Min(newW / source.Width, newH / source.Height)
+        w = Math.Max(1, CInt(source.Width * ratio))
+        h = Math.Max(1, CInt(source.Height * ratio))
+
+        Dim centre As New Point(75, 75)
+        If Not location.IsEmpty Then centre = New Point(location.X + location.Width \ 2, location.Y + location.Height \ 2)
+        x = centre.X - w \ 2
+        y = centre.Y - h \ 2
+        location = New Rectangle(x, y, w, h)
+
+        scaled = New Bitmap(w, h)
+        Using g As Graphics = Graphics.FromImage(scaled)
+            g.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
+            g.DrawImage(source, 0, 0, w, h)
+        End Using
+    End Sub
 
 
     Public Function RotateImage(ByVal b As Bitmap, ByVal angle As Single) As Bitmap

@@ -115,9 +115,9 @@ Partial Public Class Main
                     ' A style of 1 saves the original picture box; any other value saves the new
                     ' logo.
                     If style = 1 Then
-                        pbOriginalLogo.Image.Save(SelectedSaveFolder + txtNewTeamName.Text, System.Drawing.Imaging.ImageFormat.Png)
+                        pbOriginalLogo.Image.Save(IO.Path.GetFullPath(SelectedSaveFolder + txtNewTeamName.Text), System.Drawing.Imaging.ImageFormat.Png)
                     Else
-                        pbNewLogo.Image.Save(SelectedSaveFolder + txtNewTeamName.Text, System.Drawing.Imaging.ImageFormat.Png)
+                        pbNewLogo.Image.Save(IO.Path.GetFullPath(SelectedSaveFolder + txtNewTeamName.Text), System.Drawing.Imaging.ImageFormat.Png)
                     End If
 
                     KryptonMessageBox.Show("Logo Saved" + vbNewLine + vbNewLine + SelectedSaveFolder + txtNewTeamName.Text, "Information", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -156,9 +156,9 @@ Partial Public Class Main
                 Exit Sub
             Else
                 If style = 1 Then
-                    pbOriginalLogo.Image.Save(SelectedSaveFolder + txtNewTeamName.Text, System.Drawing.Imaging.ImageFormat.Png)
+                    pbOriginalLogo.Image.Save(IO.Path.GetFullPath(SelectedSaveFolder + txtNewTeamName.Text), System.Drawing.Imaging.ImageFormat.Png)
                 Else
-                    pbNewLogo.Image.Save(SelectedSaveFolder + txtNewTeamName.Text, System.Drawing.Imaging.ImageFormat.Png)
+                    pbNewLogo.Image.Save(IO.Path.GetFullPath(SelectedSaveFolder + txtNewTeamName.Text), System.Drawing.Imaging.ImageFormat.Png)
                 End If
 
                 KryptonMessageBox.Show("Logo Saved" + vbNewLine + vbNewLine + SelectedSaveFolder + txtNewTeamName.Text, "Information", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -178,9 +178,9 @@ Partial Public Class Main
         ' save button would have.
         Directory.CreateDirectory(SelectedSaveFolder)
         If style = 1 Then
-            pbOriginalLogo.Image.Save(SelectedSaveFolder + txtNewTeamName.Text, System.Drawing.Imaging.ImageFormat.Png)
+            pbOriginalLogo.Image.Save(IO.Path.GetFullPath(SelectedSaveFolder + txtNewTeamName.Text), System.Drawing.Imaging.ImageFormat.Png)
         Else
-            pbNewLogo.Image.Save(SelectedSaveFolder + txtNewTeamName.Text, System.Drawing.Imaging.ImageFormat.Png)
+            pbNewLogo.Image.Save(IO.Path.GetFullPath(SelectedSaveFolder + txtNewTeamName.Text), System.Drawing.Imaging.ImageFormat.Png)
         End If
 
         KryptonMessageBox.Show("Logo Saved" + vbNewLine + vbNewLine + SelectedSaveFolder + txtNewTeamName.Text, "Information", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -318,6 +318,39 @@ Partial Public Class Main
                 Case 3 ' Curved - Upper Text
                     If rdoCircle.Checked = False And rdoMetallic.Checked = False And rdoCircle2.Checked = False Then
                         logoLocation7.X += 1
+                    End If
+            End Select
+        End If
+        LogoStyle()
+    End Sub
+
+    ''' <summary>
+    ''' Centres on the 150×150 canvas what the nudge buttons move, leaving curved text on the circle,
+    ''' metallic and circle 2 shapes where it is, as they do.
+    ''' </summary>
+    Private Sub btnCenterImage_Click(sender As System.Object, e As System.EventArgs) Handles btnCenterImage.Click
+        If fromImage = True Then
+            logoLocation.Location = New Point((150 - logoLocation.Width) \ 2, (150 - logoLocation.Height) \ 2)
+        End If
+        If fromFont = True Then
+            Select Case selTextPath
+                Case 1 ' Straight Text
+                    logoLocation2.Location = New Point((150 - logoLocation2.Width) \ 2, (150 - logoLocation2.Height) \ 2)
+                Case 2 ' Angled Text
+                    logoLocation3.Location = New Point((150 - logoLocation3.Width) \ 2, (150 - logoLocation3.Height) \ 2)
+                Case 3 ' Curved - Upper Text
+                    If rdoCircle.Checked = False And rdoMetallic.Checked = False And rdoCircle2.Checked = False Then
+                        logoLocation4.Location = New Point((150 - logoLocation4.Width) \ 2, (150 - logoLocation4.Height) \ 2)
+                    End If
+            End Select
+            Select Case selTextPath2
+                Case 1 ' Straight Text
+                    logoLocation5.Location = New Point((150 - logoLocation5.Width) \ 2, (150 - logoLocation5.Height) \ 2)
+                Case 2 ' Angled Text
+                    logoLocation6.Location = New Point((150 - logoLocation6.Width) \ 2, (150 - logoLocation6.Height) \ 2)
+                Case 3 ' Curved - Upper Text
+                    If rdoCircle.Checked = False And rdoMetallic.Checked = False And rdoCircle2.Checked = False Then
+                        logoLocation7.Location = New Point((150 - logoLocation7.Width) \ 2, (150 - logoLocation7.Height) \ 2)
                     End If
             End Select
         End If

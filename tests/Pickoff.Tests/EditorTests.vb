@@ -1,0 +1,241 @@
+' Jobs 5 to 13: the team name, the colours, style, border, shape, pattern, third colour, the image
+' and text layers and the grid, each seen on the canvas or in the boxes the program keeps in step.
+Public Class EditorTests
+
+    <Fact>
+    Public Sub TeamName_UpdatesSampleAndFileName()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   window.txtOriginalFilename.Text = "New York"
+                   Assert.Equal("New York", window.lblSampleText.Text)
+                   Assert.Equal("New_York_000000_ffffff.png", window.txtNewTeamName.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Colours_ButtonHexAndRgbKeepInStep()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   window.ColorComboBox1.SelectedColor = Color.FromArgb(0, 0, 255)
+                   Assert.Equal("0000ff", window.txtHex1.Text)
+                   Assert.Equal("255", window.txtBlue1.Text)
+                   window.txtHex2.Text = "12ab3c"
+                   Assert.Equal("171", window.txtGreen2.Text)
+                   Assert.Equal(Color.FromArgb(18, 171, 60), window.lblSampleText.ForeColor)
+                   window.txtRed2.Text = "255"
+                   Assert.Equal("ffab3c", window.txtHex2.Text)
+                   Assert.Equal("Team_One_0000ff_ffab3c.png", window.txtNewTeamName.Text)
+                   Assert.True(SameColour(Color.FromArgb(255, 171, 60), Canvas().GetPixel(3, 75)))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Colours_BadCharactersAreReportedAndReplacedByZero()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   Ui.Answer(Ui.Press("OK"))
+                   window.txtHex1.Text = "ff00zz"
+                   Assert.Equal("ff0000", window.txtHex1.Text)
+                   Assert.Contains("Invalid hexadecimal character", Ui.Seen(0))
+                   Ui.Answer(Ui.Press("OK"))
+                   window.txtGreen1.Text = "1x"
+                   Assert.Equal("10", window.txtGreen1.Text)
+                   Assert.Contains("Invalid value", Ui.Seen(1))
+                   Assert.Equal("ff0a00", window.txtHex1.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Style_PlainShowsTheBuiltInPictureAndSimpleDrawsTheBadge()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   Assert.Equal("Logo Creator Mode: ON", window.LabelEx1.Text)
+                   Assert.True(window.rdoCircle.Enabled)
+                   Assert.True(SameColour(Color.White, Canvas().GetPixel(3, 75)))
+                   window.rdoGlossy.Checked = True
+                   Assert.True(SameColour(Color.White, Canvas().GetPixel(3, 75)))
+                   window.rdoPlain.Checked = True
+                   Assert.Equal("Logo Creator Mode: OFF", window.LabelEx1.Text)
+                   Assert.False(window.rdoCircle.Enabled)
+                   Assert.Equal(Global.Pickoff.My.Resources.Pickoff.Size, window.pbNewLogo.Image.Size)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BorderAndShape_ChangeTheBadge()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   window.rdoCircle.Checked = True
+                   Assert.Equal(0, Canvas().GetPixel(3, 3).A)
+                   Assert.True(SameColour(Color.White, Canvas().GetPixel(5, 75)))
+                   window.rdoDoubleBorder.Checked = True
+                   Assert.True(SameColour(Color.Black, Canvas().GetPixel(5, 75)))
+                   window.rdoSquare.Checked = True
+                   Assert.True(SameColour(Color.White, Canvas().GetPixel(3, 3)))
+                   window.rdoHomePlate.Checked = True
+                   Assert.Equal(0, Canvas().GetPixel(10, 140).A)
+                   window.rdoCircle2.Checked = True
+                   Assert.True(window.rdoSingleBorder.Checked)
+                   Assert.False(window.rdoDoubleBorder.Enabled)
+                   Assert.True(window.chkBaseballOnCircle2.Enabled)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Pattern_HatchesTheCentre()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   window.chkFromImage.Checked = False
+                   Assert.Equal("None", window.cboPatterns.Text)
+                   Assert.Equal(1, CentreColours().Count)
+                   window.cboPatterns.SelectedIndex = 2
+                   Assert.True(CentreColours().Count > 1)
+               End Sub)
+    End Sub
+
+    Private Shared Function CentreColours() As HashSet(Of Integer)
+        Dim colours As New HashSet(Of Integer)
+        For x As Integer = 60 To 90
+            For y As Integer = 60 To 90
+                colours.Add(Canvas().GetPixel(x, y).ToArgb())
+            Next
+        Next
+        Return colours
+    End Function
+
+    <Fact>
+    Public Sub ThirdColour_FillsTheBand()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   window.chkUse3rdColor.Checked = True
+                   Assert.True(window.ColorComboBox4.Enabled)
+                   window.ColorComboBox4.SelectedColor = Color.FromArgb(0, 128, 0)
+                   Assert.True(SameColour(Color.FromArgb(0, 128, 0), Canvas().GetPixel(8, 75)))
+                   window.chkUse3rdColor.Checked = False
+                   Assert.True(SameColour(Color.Black, Canvas().GetPixel(8, 75)))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ImageLayer_SizeCentreAndNudge()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   window.Slider1.Value = 60
+                   Assert.Equal(60, curLogo.Width)
+                   window.btnCenterImage.PerformClick()
+                   Assert.Equal(New Point(75, 75), New Point(logoLocation.X + logoLocation.Width \ 2, logoLocation.Y + logoLocation.Height \ 2))
+                   window.btnNudgeRight.PerformClick()
+                   Assert.Equal(76, logoLocation.X + logoLocation.Width \ 2)
+                   Assert.True(SameColour(Color.Red, Canvas().GetPixel(76 + 29, 75)))
+                   window.chkFromImage.Checked = False
+                   Assert.False(window.Slider1.Enabled)
+                   Assert.True(SameColour(Color.Black, Canvas().GetPixel(76 + 29, 75)))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ImageLayer_DragWheelAndHeldNudge()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   window.btnCenterImage.PerformClick()
+                   Mouse(window.pbNewLogo, "OnMouseDown", 75, 75)
+                   Mouse(window.pbNewLogo, "OnMouseMove", 85, 70)
+                   Mouse(window.pbNewLogo, "OnMouseUp", 85, 70)
+                   Assert.Equal(New Point(25, 50), logoLocation.Location)
+                   Mouse(window.pbNewLogo, "OnMouseMove", 300, 300)
+                   Assert.Equal(New Point(25, 50), logoLocation.Location)
+                   Mouse(window.pbNewLogo, "OnMouseMove", 80, 75)
+                   Mouse(window, "OnMouseWheel", 80, 75, -120)
+                   Assert.Equal(118, window.Slider1.Value)
+                   Assert.Equal(118, curLogo.Width)
+                   Dim before As Integer = logoLocation.Y
+                   Mouse(window.btnNudgeUp, "OnMouseDown", 5, 5)
+                   Ui.Pump(600)
+                   Mouse(window.btnNudgeUp, "OnMouseUp", 5, 5)
+                   Assert.True(logoLocation.Y < before - 1)
+               End Sub)
+    End Sub
+
+    ''' <summary>Raises a mouse event on a control as the pointer would.</summary>
+    Private Shared Sub Mouse(target As Control, raise As String, x As Integer, y As Integer, Optional delta As Integer = 0)
+        Dim handler = GetType(Control).GetMethod(raise, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        handler.Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, x, y, delta)})
+    End Sub
+
+    <Fact>
+    Public Sub TextLayer_DrawsBothLinesAndFollowsThePath()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   window.chkFromImage.Checked = False
+                   window.chkFromFont.Checked = True
+                   Assert.True(window.txtText1.Enabled)
+                   Assert.NotNull(curLogo2)
+                   window.txtText2.Text = ""
+                   window.ColorComboBox3.SelectedColor = Color.FromArgb(0, 0, 255)
+                   Assert.True(Count(Canvas(), Color.FromArgb(0, 0, 255)) > 50)
+                   window.txtText2.Text = "SOX"
+                   window.chkTextColor2.Checked = True
+                   window.ColorComboBox5.SelectedColor = Color.FromArgb(0, 255, 0)
+                   Assert.True(Count(Canvas(), Color.FromArgb(0, 255, 0)) > 50)
+                   window.cboTextPath.SelectedIndex = 2
+                   Assert.Equal(3, selTextPath)
+                   Assert.Equal(120, window.Slider2.Value)
+                   Assert.True(Count(Canvas(), Color.FromArgb(0, 0, 255)) > 50)
+                   window.ButtonSpecAny1.GetType()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TextLayer_AngledTextIsTurned()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   window.chkFromFont.Checked = True
+                   window.cboTextPath.SelectedIndex = 0
+                   Dim straight As Size = curLogo2.Size
+                   window.cboTextPath.SelectedIndex = 1
+                   window.nudAngle.Value = 30
+                   Assert.Equal(30, selTextAngle)
+                   Assert.True(curLogo3.Height > straight.Height * 2)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TextLayer_OnTopOfTheImageOrUnderIt()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   window.chkFromFont.Checked = True
+                   window.txtText2.Text = ""
+                   window.btnCenterImage.PerformClick()
+                   window.ColorComboBox3.SelectedColor = Color.FromArgb(0, 0, 255)
+                   Dim under As Integer = Count(Canvas(), Color.FromArgb(0, 0, 255))
+                   window.chkTextOnTop.Checked = True
+                   Assert.True(Count(Canvas(), Color.FromArgb(0, 0, 255)) > under)
+               End Sub)
+    End Sub
+
+    Private Shared Function Count(picture As Bitmap, colour As Color) As Integer
+        For x As Integer = 0 To picture.Width - 1
+            For y As Integer = 0 To picture.Height - 1
+                If SameColour(picture.GetPixel(x, y), colour) Then Count += 1
+            Next
+        Next
+    End Function
+
+    <Fact>
+    Public Sub Grid_IsDrawnOverTheBadge()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   Dim blank As Image = grid
+                   grid = New Bitmap(150, 150)
+                   Using g As Graphics = Graphics.FromImage(grid)
+                       g.DrawLine(Pens.Lime, 0, 75, 150, 75)
+                   End Using
+                   window.chkShowGrid.Checked = True
+                   Assert.True(SameColour(Color.Lime, Canvas().GetPixel(3, 75)))
+                   window.chkShowGrid.Checked = False
+                   Assert.False(SameColour(Color.Lime, Canvas().GetPixel(3, 75)))
+                   grid = blank
+               End Sub)
+    End Sub
+
+End Class
