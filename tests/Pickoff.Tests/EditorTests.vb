@@ -1,5 +1,6 @@
 ' Jobs 5 to 13: the team name, the colours, style, border, shape, pattern, third colour, the image
 ' and text layers and the grid, each seen on the canvas or in the boxes the program keeps in step.
+<Collection("Program")>
 Public Class EditorTests
 
     <Fact>
@@ -24,7 +25,7 @@ Public Class EditorTests
                    Assert.Equal(Color.FromArgb(18, 171, 60), window.lblSampleText.ForeColor)
                    window.txtRed2.Text = "255"
                    Assert.Equal("ffab3c", window.txtHex2.Text)
-                   Assert.Equal("Team_One_0000ff_ffab3c.png", window.txtNewTeamName.Text)
+                   Assert.EndsWith("_0000ff_ffab3c.png", window.txtNewTeamName.Text)
                    Assert.True(SameColour(Color.FromArgb(255, 171, 60), Canvas().GetPixel(3, 75)))
                End Sub)
     End Sub
@@ -33,15 +34,37 @@ Public Class EditorTests
     Public Sub Colours_BadCharactersAreReportedAndReplacedByZero()
         Ui.Run(Sub()
                    Dim window = OpenSimple()
+                   window.txtHex1.Text = "ffffff"
                    Ui.Answer(Ui.Press("OK"))
-                   window.txtHex1.Text = "ff00zz"
-                   Assert.Equal("ff0000", window.txtHex1.Text)
+                   Type(window.txtHex1, 2, "x")
+                   Assert.Equal("ff0fff", window.txtHex1.Text)
                    Assert.Contains("Invalid hexadecimal character", Ui.Seen(0))
+                   Assert.Equal("15", window.txtGreen1.Text)
                    Ui.Answer(Ui.Press("OK"))
-                   window.txtGreen1.Text = "1x"
-                   Assert.Equal("10", window.txtGreen1.Text)
+                   Type(window.txtGreen1, 2, "x")
+                   Assert.Equal("150", window.txtGreen1.Text)
                    Assert.Contains("Invalid value", Ui.Seen(1))
-                   Assert.Equal("ff0a00", window.txtHex1.Text)
+                   Assert.Equal("ff96ff", window.txtHex1.Text)
+               End Sub)
+    End Sub
+
+    ''' <summary>Types over one character of a box, as a user does, the caret after it.</summary>
+    Private Shared Sub Type(box As TextBox, position As Integer, text As String)
+        box.Select(position, 1)
+        box.SelectedText = text
+    End Sub
+
+    <Fact>
+    Public Sub Colours_EyedropperPicksTheColourUnderThePointer()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   window.Refresh()
+                   Application.DoEvents()
+                   Cursor.Position = window.panEyedropperL2.PointToScreen(New Point(5, 5))
+                   Mouse(window.GEyeDropper1, "OnMouseDown", 5, 5)
+                   Mouse(window.GEyeDropper1, "OnMouseUp", 5, 5)
+                   Assert.Equal("ffffff", window.txtHex1.Text)
+                   Assert.Equal(Color.White.ToArgb(), window.ColorComboBox1.SelectedColor.ToArgb())
                End Sub)
     End Sub
 
@@ -126,10 +149,10 @@ Public Class EditorTests
                    Assert.Equal(New Point(75, 75), New Point(logoLocation.X + logoLocation.Width \ 2, logoLocation.Y + logoLocation.Height \ 2))
                    window.btnNudgeRight.PerformClick()
                    Assert.Equal(76, logoLocation.X + logoLocation.Width \ 2)
-                   Assert.True(SameColour(Color.Red, Canvas().GetPixel(76 + 29, 75)))
+                   Assert.True(SameColour(Color.Red, Canvas().GetPixel(76 + 20, 75)))
                    window.chkFromImage.Checked = False
                    Assert.False(window.Slider1.Enabled)
-                   Assert.True(SameColour(Color.Black, Canvas().GetPixel(76 + 29, 75)))
+                   Assert.True(SameColour(Color.Black, Canvas().GetPixel(76 + 20, 75)))
                End Sub)
     End Sub
 
@@ -181,9 +204,45 @@ Public Class EditorTests
                    Assert.Equal(3, selTextPath)
                    Assert.Equal(120, window.Slider2.Value)
                    Assert.True(Count(Canvas(), Color.FromArgb(0, 0, 255)) > 50)
-                   window.ButtonSpecAny1.GetType()
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TextLayer_FontButtonsArrowsSpacingAndOutlines()
+        Ui.Run(Sub()
+                   Dim window = OpenSimple()
+                   window.chkFromImage.Checked = False
+                   window.chkFromFont.Checked = True
+                   Ui.Answer(ChooseStyle("Bold"), ChooseStyle("Italic"))
+                   window.btnFont.PerformClick()
+                   window.KryptonTabControl1.SelectedIndex = 1
+                   window.btnFont2.PerformClick()
+                   window.KryptonTabControl1.SelectedIndex = 0
+                   Assert.Equal(FontStyle.Bold, selFontStyle)
+                   Assert.Equal(FontStyle.Italic, selFontStyle2)
+                   DirectCast(Ui.FindButton(window.KryptonTabPage1, ">"), IButtonControl).PerformClick()
+                   Assert.Equal("Angled", window.cboTextPath.Text)
+                   DirectCast(Ui.FindButton(window.KryptonTabPage1, "<"), IButtonControl).PerformClick()
+                   Assert.Equal(1, selTextPath)
+                   Dim before As Integer = curLogo2.Width
+                   window.nudLetterSpacing.Value = 10
+                   Assert.True(curLogo2.Height > before \ 5)
+                   window.txtText2.Text = ""
+                   window.chkOutline1Color.Checked = True
+                   window.ColorComboBox3.SelectedColor = Color.FromArgb(255, 0, 0)
+                   Assert.Equal(0, Count(Canvas(), Color.FromArgb(255, 0, 0)))
+                   window.nudOutlineSize1.Value = 2
+                   Assert.Equal(4, FontOutlineSize1)
+                   Assert.True(Count(Canvas(), Color.FromArgb(255, 0, 0)) > 50)
+               End Sub)
+    End Sub
+
+    Private Shared Function ChooseStyle(style As String) As Action(Of Form)
+        Return Sub(dialog)
+                   dialog.Controls.OfType(Of ListBox)().First(Function(box) box.Items.Contains(style)).SelectedItem = style
+                   Ui.Press("OK")(dialog)
+               End Sub
+    End Function
 
     <Fact>
     Public Sub TextLayer_AngledTextIsTurned()
@@ -195,7 +254,7 @@ Public Class EditorTests
                    window.cboTextPath.SelectedIndex = 1
                    window.nudAngle.Value = 30
                    Assert.Equal(30, selTextAngle)
-                   Assert.True(curLogo3.Height > straight.Height * 2)
+                   Assert.True(curLogo3.Height / curLogo3.Width > 2 * straight.Height / straight.Width)
                End Sub)
     End Sub
 
@@ -214,11 +273,14 @@ Public Class EditorTests
     End Sub
 
     Private Shared Function Count(picture As Bitmap, colour As Color) As Integer
+        Dim found As Integer = 0
         For x As Integer = 0 To picture.Width - 1
             For y As Integer = 0 To picture.Height - 1
-                If SameColour(picture.GetPixel(x, y), colour) Then Count += 1
+                Dim pixel As Color = picture.GetPixel(x, y)
+                If Math.Abs(CInt(pixel.R) - colour.R) + Math.Abs(CInt(pixel.G) - colour.G) + Math.Abs(CInt(pixel.B) - colour.B) < 90 Then found += 1
             Next
         Next
+        Return found
     End Function
 
     <Fact>

@@ -46,6 +46,8 @@ Friend Module Folders
         window.cboPatterns.SelectedIndex = 0
         window.cboTextPath.SelectedIndex = 0
         window.cboTextPath2.SelectedIndex = 0
+        window.nudLetterSpacing.Value = 100
+        window.nudOutlineSize1.Value = 0
         window.txtText1.Text = "CALNOREN"
         window.txtText2.Text = "PICKOFF"
         window.chkFromFont.Checked = False

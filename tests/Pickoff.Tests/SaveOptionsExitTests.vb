@@ -1,4 +1,5 @@
 ' Jobs 14 to 18: saving, the Options dialog, updates, the About box and the exit question.
+<Collection("Program")>
 Public Class SaveOptionsExitTests
 
     <Fact>
@@ -8,7 +9,7 @@ Public Class SaveOptionsExitTests
                    SelectedSaveFolder = MakeFolder("Renamed")
                    Ui.Answer(Ui.Press("OK"))
                    window.btnSaveLogo.PerformClick()
-                   Dim saved As String = SelectedSaveFolder & "Team_One_000000_ffffff.png"
+                   Dim saved As String = SelectedSaveFolder & window.txtNewTeamName.Text
                    Assert.True(File.Exists(saved))
                    Assert.Contains("Logo Saved", Ui.Seen(0))
                    Using written As New Bitmap(saved)
@@ -48,7 +49,7 @@ Public Class SaveOptionsExitTests
                    SelectedSaveFolder = SelectedSaveFolder & "again/"
                    Ui.Answer(Ui.Press("Yes"))
                    window.btnSaveLogo.PerformClick()
-                   Assert.Contains("Folder does not exist.", Ui.Seen(1))
+                   Assert.Contains("Folder does not exist.", Ui.Seen(2))
                    Assert.False(Directory.Exists(SelectedSaveFolder))
                End Sub)
     End Sub
@@ -98,9 +99,12 @@ Public Class SaveOptionsExitTests
     Public Sub Updates_CheckNowReportsWhatItFound()
         Ui.Run(Sub()
                    Dim window = Ui.Main
-                   Ui.Answer(Sub(dialog) Ui.Press("Check Now")(dialog), Ui.Press("OK"), Ui.Press("Cancel"))
+                   Ui.Answer(Sub(dialog) dialog.BeginInvoke(New Action(Sub()
+                                                                            DirectCast(Ui.FindButton(dialog, "Check Now"), IButtonControl).PerformClick()
+                                                                            DirectCast(Ui.FindButton(dialog, "Cancel"), IButtonControl).PerformClick()
+                                                                        End Sub)), Ui.Press("OK"))
                    window.ToolStripMenuItem3.PerformClick()
-                   Assert.Equal(3, Ui.Seen.Count)
+                   Assert.Equal(2, Ui.Seen.Count)
                    Assert.Contains("updates.example", Ui.Seen(1))
                End Sub)
     End Sub

@@ -1,4 +1,5 @@
 ' Jobs 1 to 4: the start, the logo folder, one loaded image and the pick in the list.
+<Collection("Program")>
 Public Class StartAndFolderTests
 
     Private Shared ReadOnly OptionsFile As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "elrelor Software", "Pickoff", "olccfb.xml")
@@ -69,8 +70,9 @@ Public Class StartAndFolderTests
                    Folders.Open(MakeFolder("two", "a.png", "b.png"))
                    Dim picture As String = MakeFolder("loaded", "Blue Jays.png") & "Blue Jays.png"
                    Ui.Answer(Sub(dialog)
-                                 window.OpenFileDialog1.FileName = picture
-                                 dialog.DialogResult = DialogResult.OK
+                                 dialog.Controls.OfType(Of ComboBox)().First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = picture
+                                 ' Mono's file view makes its thumbnails first, as it does before a user can click.
+                                 Ui.Later(1500, Sub() Ui.Press("Open")(dialog))
                              End Sub)
                    window.btnLoadImage.PerformClick()
                    Assert.Equal(1, window.ListView1.Items.Count)
@@ -84,10 +86,11 @@ Public Class StartAndFolderTests
         Ui.Run(Sub()
                    Dim window = Ui.Main
                    Folders.Open(MakeFolder("pick", "Cubs.png", "Red Sox.png"))
-                   Pick(1)
+                   Dim other As Integer = If(window.ListView1.Items(0).Text = "Red Sox.png", 0, 1)
+                   Pick(other)
                    Assert.Equal("Red Sox", window.txtOriginalFilename.Text)
                    Assert.Equal("Red_Sox_000000_ffffff.png", window.txtNewTeamName.Text)
-                   Assert.Equal("2 of 2 Image(s)", window.ToolStripStatusLabel2.Text)
+                   Assert.Equal(other + 1 & " of 2 Image(s)", window.ToolStripStatusLabel2.Text)
                    Assert.Equal(New Size(120, 40), curLogo.Size)
                End Sub)
     End Sub
