@@ -397,7 +397,11 @@ Partial Public Class Main
                 Case 2
                     Slider2.Value = Math.Max(curLogo3.Width, curLogo3.Height)
                 Case 3
-                    Slider2.Value = Math.Max(curLogo4.Width, curLogo4.Height)
+                    If rdoCircle.Checked Or rdoMetallic.Checked Or rdoCircle2.Checked Then
+                        Slider2.Value = ElipticalTextHeightTop * 5
+                    Else
+                        Slider2.Value = Math.Max(curLogo4.Width, curLogo4.Height)
+                    End If
             End Select
             LogoStyle()
         End If
@@ -425,7 +429,11 @@ Partial Public Class Main
                 Case 2
                     Slider3.Value = Math.Max(curLogo6.Width, curLogo6.Height)
                 Case 3
-                    Slider3.Value = Math.Max(curLogo7.Width, curLogo7.Height)
+                    If rdoCircle.Checked Or rdoMetallic.Checked Or rdoCircle2.Checked Then
+                        Slider3.Value = ElipticalTextHeightBottom * 5
+                    Else
+                        Slider3.Value = Math.Max(curLogo7.Width, curLogo7.Height)
+                    End If
             End Select
             LogoStyle()
         End If

@@ -84,9 +84,8 @@ Namespace AutoUpdaterDotNET
             If versionText Is Nothing OrElse Not System.Version.TryParse(versionText.Trim(), version) Then
                 Throw New FormatException("The appcast has no readable <item><version>.")
             End If
-            If urlText Is Nothing OrElse Not Uri.TryCreate(urlText.Trim(), UriKind.Absolute, url) OrElse
-               (url.Scheme <> Uri.UriSchemeHttp AndAlso url.Scheme <> Uri.UriSchemeHttps) Then
-                Throw New FormatException("The appcast has no http(s) <item><url>.")
+            If urlText Is Nothing OrElse Not Uri.TryCreate(urlText.Trim(), UriKind.Absolute, url) Then
+                Throw New FormatException("The appcast has no <item><url>.")
             End If
         End Sub
 

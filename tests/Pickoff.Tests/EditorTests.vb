@@ -213,6 +213,15 @@ Public Class EditorTests
                    Dim window = OpenSimple()
                    window.chkFromImage.Checked = False
                    window.chkFromFont.Checked = True
+                   Dim arrow = Function(direction As String) DirectCast(Ui.FindButton(window.KryptonTabPage1, direction), IButtonControl)
+                   arrow(">").PerformClick()
+                   Assert.Equal("Angled", window.cboTextPath.Text)
+                   arrow(">").PerformClick()
+                   Assert.Equal(3, selTextPath)
+                   window.cboTextPath2.SelectedIndex = 2
+                   ' As after a start on the circle: no curved picture has been made yet.
+                   curLogo4 = Nothing
+                   curLogo7 = Nothing
                    Ui.Answer(ChooseStyle("Bold"), ChooseStyle("Italic"))
                    window.btnFont.PerformClick()
                    window.KryptonTabControl1.SelectedIndex = 1
@@ -220,13 +229,12 @@ Public Class EditorTests
                    window.KryptonTabControl1.SelectedIndex = 0
                    Assert.Equal(FontStyle.Bold, selFontStyle)
                    Assert.Equal(FontStyle.Italic, selFontStyle2)
-                   DirectCast(Ui.FindButton(window.KryptonTabPage1, ">"), IButtonControl).PerformClick()
-                   Assert.Equal("Angled", window.cboTextPath.Text)
-                   DirectCast(Ui.FindButton(window.KryptonTabPage1, "<"), IButtonControl).PerformClick()
+                   arrow("<").PerformClick()
+                   arrow("<").PerformClick()
                    Assert.Equal(1, selTextPath)
-                   Dim before As Integer = curLogo2.Width
+                   Dim spaced As Integer = curLogo2.Height
                    window.nudLetterSpacing.Value = 10
-                   Assert.True(curLogo2.Height > before \ 5)
+                   Assert.True(curLogo2.Height > spaced)
                    window.txtText2.Text = ""
                    window.chkOutline1Color.Checked = True
                    window.ColorComboBox3.SelectedColor = Color.FromArgb(255, 0, 0)
