@@ -44,12 +44,12 @@ Friend Module Folders
         window.chkShowGrid.Checked = False
         window.chkTextOnTop.Checked = False
         window.cboPatterns.SelectedIndex = 0
+        window.txtText1.Text = "CALNOREN"
+        window.txtText2.Text = "PICKOFF"
         window.cboTextPath.SelectedIndex = 0
         window.cboTextPath2.SelectedIndex = 0
         window.nudLetterSpacing.Value = 100
         window.nudOutlineSize1.Value = 0
-        window.txtText1.Text = "CALNOREN"
-        window.txtText2.Text = "PICKOFF"
         window.chkFromFont.Checked = False
         window.chkFromImage.Checked = True
         window.rdoSimple.Checked = True
