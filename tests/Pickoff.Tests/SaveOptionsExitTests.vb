@@ -6,10 +6,12 @@ Public Class SaveOptionsExitTests
     Public Sub Save_WritesThePngIntoTheSaveFolder()
         Ui.Run(Sub()
                    Dim window = OpenSimple()
-                   SelectedSaveFolder = MakeFolder("Renamed")
+                   ' The default save folder, as the program names it with backslashes.
+                   SelectedSaveFolder = MyDocumentsPath & "Renamed Logos\"
+                   Dim saved As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "elrelor Software", "Pickoff", "Renamed Logos", window.txtNewTeamName.Text)
+                   File.Delete(saved)
                    Ui.Answer(Ui.Press("OK"))
                    window.btnSaveLogo.PerformClick()
-                   Dim saved As String = SelectedSaveFolder & window.txtNewTeamName.Text
                    Assert.True(File.Exists(saved))
                    Assert.Contains("Logo Saved", Ui.Seen(0))
                    Using written As New Bitmap(saved)
