@@ -1,12 +1,12 @@
 ''' <summary>
 ''' The About window opened from Help, About. It shows the title, version, copyright, company and
-''' description that the build file sets, read through My.Application.Info, and closes on OK, Enter
-''' or Esc.
+''' description that the build file sets, read through My.Application.Info; OK, Enter or Esc ends
+''' the dialog.
 ''' </summary>
 Public Class AboutBox1
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    Private WithEvents btnOK As New Button
+    Private ReadOnly btnOK As New Button
 
     Public Sub New()
         Dim info = My.Application.Info
@@ -44,11 +44,6 @@ Public Class AboutBox1
                                     .Location = New Point(12, top), .Size = New Size(356, height)}
         If font IsNot Nothing Then line.Font = font
         Me.Controls.Add(line)
-    End Sub
-
-    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        ' DialogResult already ends a modal show; Close also covers a window shown with Show.
-        Me.Close()
     End Sub
 
 End Class

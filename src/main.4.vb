@@ -330,32 +330,37 @@ Partial Public Class Main
     ''' </summary>
     Private Sub btnCenterImage_Click(sender As System.Object, e As System.EventArgs) Handles btnCenterImage.Click
         If fromImage = True Then
-            logoLocation.Location = New Point((150 - logoLocation.Width) \ 2, (150 - logoLocation.Height) \ 2)
+            logoLocation.Location = CanvasCentre(logoLocation)
         End If
         If fromFont = True Then
             Select Case selTextPath
                 Case 1 ' Straight Text
-                    logoLocation2.Location = New Point((150 - logoLocation2.Width) \ 2, (150 - logoLocation2.Height) \ 2)
+                    logoLocation2.Location = CanvasCentre(logoLocation2)
                 Case 2 ' Angled Text
-                    logoLocation3.Location = New Point((150 - logoLocation3.Width) \ 2, (150 - logoLocation3.Height) \ 2)
+                    logoLocation3.Location = CanvasCentre(logoLocation3)
                 Case 3 ' Curved - Upper Text
                     If rdoCircle.Checked = False And rdoMetallic.Checked = False And rdoCircle2.Checked = False Then
-                        logoLocation4.Location = New Point((150 - logoLocation4.Width) \ 2, (150 - logoLocation4.Height) \ 2)
+                        logoLocation4.Location = CanvasCentre(logoLocation4)
                     End If
             End Select
             Select Case selTextPath2
                 Case 1 ' Straight Text
-                    logoLocation5.Location = New Point((150 - logoLocation5.Width) \ 2, (150 - logoLocation5.Height) \ 2)
+                    logoLocation5.Location = CanvasCentre(logoLocation5)
                 Case 2 ' Angled Text
-                    logoLocation6.Location = New Point((150 - logoLocation6.Width) \ 2, (150 - logoLocation6.Height) \ 2)
+                    logoLocation6.Location = CanvasCentre(logoLocation6)
                 Case 3 ' Curved - Upper Text
                     If rdoCircle.Checked = False And rdoMetallic.Checked = False And rdoCircle2.Checked = False Then
-                        logoLocation7.Location = New Point((150 - logoLocation7.Width) \ 2, (150 - logoLocation7.Height) \ 2)
+                        logoLocation7.Location = CanvasCentre(logoLocation7)
                     End If
             End Select
         End If
         LogoStyle()
     End Sub
+
+    ' The corner that puts an item's centre on the canvas centre.
+    Private Function CanvasCentre(item As Rectangle) As Point
+        Return New Point((150 - item.Width) \ 2, (150 - item.Height) \ 2)
+    End Function
 
     ''' <summary>
     ''' MouseDown starts the repeat and MouseUp stops it. The button's Click still fires on release,
