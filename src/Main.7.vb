@@ -242,7 +242,7 @@ Partial Public Class Main
         ' of 0.25, so the text starts 0.785 rad (45°) before the centre.
         Dim radiansToTextStart = radiansToTextCentre - CSng(Math.PI * totalTextWidthAsFractionOfCircumference)
 
-        For i = 0 To text.Length - 1
+        For i As Integer = 0 To text.Length - 1
             Dim character = text(i)
 
             ' find the centre of the current character
@@ -312,7 +312,7 @@ Partial Public Class Main
         Dim totalTextWidthAsFractionOfCircumference = totalTextWidth / circumference
         Dim radiansToTextStart = radiansToTextCentre + CSng(Math.PI * totalTextWidthAsFractionOfCircumference)
 
-        For i = 0 To text.Length - 1
+        For i As Integer = 0 To text.Length - 1
             Dim character = text(i)
 
             ' find the centre of the current character

@@ -569,8 +569,8 @@ Module modFileIO
         i = Main.ListView1.SelectedItems(0).Index
         OriginalLogoName = Main.ListView1.SelectedItems(0).Text
         CompletePath = SelectedFolder & OriginalLogoName
-        TempLogoName = IO.Path.GetFileNameWithoutExtension(OriginalLogoName)
-        NewLogoName = TempLogoName.Replace(" ", "_")
+        TempLogoName = IO.Path.GetFileNameWithoutExtension(OriginalLogoName).Replace(" ", "_")
+        NewLogoName = TempLogoName
         ' The picture is copied out of the stream, so the file is not kept locked.
         Using logoFile As IO.Stream = IO.File.OpenRead(CompletePath)
             originalLogo1 = New Bitmap(Image.FromStream(logoFile))

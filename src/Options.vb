@@ -94,6 +94,7 @@ Public Class Options
 
 #Region "SetOptions"
     Private Sub KryptonbtnOK_Click(sender As Object, e As EventArgs) Handles KryptonbtnOK.Click
+        Dim FolderInUse As String = SelectedFolder
 
         SelectedFolderOption = KryptontxtSelFolder.Text
         SelectedSaveFolderOption = KryptontxtSaveFolder.Text
@@ -140,9 +141,9 @@ Public Class Options
         ' this point.
         setOptions()
 
-        ' The options are reread and the main window's controls refreshed only after a new logo
-        ' folder was browsed to.
-        If SelectedFolderChanged = True Then
+        ' The options are reread and the main window's controls refreshed after a new logo
+        ' folder was browsed to, or when the folder in use changed.
+        If SelectedFolderChanged = True Or SelectedFolder <> FolderInUse Then
             Me.Cursor = Cursors.WaitCursor
             getOptions()
             Main.SetAllControls()

@@ -113,8 +113,10 @@ Module ResizeModule
     ''' Fits a picture into the size set for its slot and keeps the result and its rectangle in that
     ''' slot's fields: 0 the original-logo preview, 1 the logo image layer, 2 to 4 the first text
     ''' (straight, angled, curved) and 5 to 7 the second. Angled text (3 and 6) is turned first.
+    ''' Nothing, which TrimBitmap gives for a text of only spaces, fills the slot with a clear picture.
     ''' </summary>
     Public Sub scaleImage(ByVal source As Bitmap, ByVal slot As Integer)
+        If source Is Nothing Then source = New Bitmap(1, 1)
         Select Case slot
             Case 0
                 fitImage(source, 150, newWidthSave, newHeightSave, newSaveX, newSaveY, bmpSaveW, bmpSaveH, logoLocationSave, curLogoSave)

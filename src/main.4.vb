@@ -493,8 +493,8 @@ Partial Public Class Main
         panEyedropperL1.BackColor = CurrColor
         pnlSample.BackColor = CurrColor
 
-        ' Rebuilt from TempLogoName, which keeps its spaces, so this overwrites the underscored
-        ' name set at load. "Lions" with hex codes A and B gives "Lions_A_B.png". Color2 holds
+        ' Rebuilt from TempLogoName, the team name with underscores for spaces.
+        ' "Lions" with hex codes A and B gives "Lions_A_B.png". Color2 holds
         ' whatever the second colour was last set to.
         NewLogoName = TempLogoName + "_" + Color1 + "_" + Color2
         'Update New Logo Name

@@ -269,8 +269,11 @@ Namespace ComponentFactory.Krypton.Toolkit
         Inherits NumericUpDown
     End Class
 
+    ''' <summary>Leaves the mouse wheel to the form, which resizes the item under the pointer.</summary>
     Public Class KryptonTrackBar
         Inherits TrackBar
+        Protected Overrides Sub OnMouseWheel(e As MouseEventArgs)
+        End Sub
     End Class
 
     Public Class KryptonTabControl

@@ -167,10 +167,17 @@ Public Class EditorTests
                    Assert.Equal(New Point(25, 50), logoLocation.Location)
                    Mouse(window.pbNewLogo, "OnMouseMove", 300, 300)
                    Assert.Equal(New Point(25, 50), logoLocation.Location)
+                   window.Slider1.Value = 120
                    Mouse(window.pbNewLogo, "OnMouseMove", 80, 75)
-                   Mouse(window, "OnMouseWheel", 80, 75, -120)
-                   Assert.Equal(118, window.Slider1.Value)
-                   Assert.Equal(118, curLogo.Width)
+                   Wheel(window.Slider1, 120)
+                   Assert.Equal(122, window.Slider1.Value)
+                   Assert.Equal(122, curLogo.Width)
+                   window.Slider1.Value = 150
+                   Wheel(window.Slider1, 120)
+                   Assert.Equal(150, window.Slider1.Value)
+                   Mouse(window.pbNewLogo, "OnMouseMove", 2, 2)
+                   Wheel(window.Slider1, -120)
+                   Assert.Equal(150, window.Slider1.Value)
                    Dim before As Integer = logoLocation.Y
                    Mouse(window.btnNudgeUp, "OnMouseDown", 5, 5)
                    Ui.Pump(600)
@@ -179,10 +186,16 @@ Public Class EditorTests
                End Sub)
     End Sub
 
+    ''' <summary>Turns the wheel one notch as the window gets it here: a message to the focused control.</summary>
+    Private Shared Sub Wheel(focused As Control, delta As Integer)
+        Dim handler = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        handler.Invoke(focused, {Message.Create(focused.Handle, &H20A, New IntPtr(delta << 16), IntPtr.Zero)})
+    End Sub
+
     ''' <summary>Raises a mouse event on a control as the pointer would.</summary>
-    Private Shared Sub Mouse(target As Control, raise As String, x As Integer, y As Integer, Optional delta As Integer = 0)
+    Private Shared Sub Mouse(target As Control, raise As String, x As Integer, y As Integer)
         Dim handler = GetType(Control).GetMethod(raise, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        handler.Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, x, y, delta)})
+        handler.Invoke(target, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
     End Sub
 
     <Fact>
@@ -203,6 +216,18 @@ Public Class EditorTests
                    window.cboTextPath.SelectedIndex = 2
                    Assert.Equal(3, selTextPath)
                    Assert.Equal(120, window.Slider2.Value)
+                   ' Drawing the curved text keeps the index of the logo picked in the list.
+                   window.pbNewLogo.Refresh()
+                   Assert.Equal(0, i)
+                   Assert.True(Count(Canvas(), Color.FromArgb(0, 0, 255)) > 50)
+                   ' A text of only spaces draws nothing, straight or angled, and letters draw again.
+                   window.txtText2.Text = ""
+                   window.cboTextPath.SelectedIndex = 0
+                   window.txtText1.Text = " "
+                   Assert.Equal(0, Count(Canvas(), Color.FromArgb(0, 0, 255)))
+                   window.cboTextPath.SelectedIndex = 1
+                   Assert.Equal(0, Count(Canvas(), Color.FromArgb(0, 0, 255)))
+                   window.txtText1.Text = " SOX"
                    Assert.True(Count(Canvas(), Color.FromArgb(0, 0, 255)) > 50)
                End Sub)
     End Sub

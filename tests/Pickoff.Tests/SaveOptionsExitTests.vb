@@ -57,6 +57,23 @@ Public Class SaveOptionsExitTests
     End Sub
 
     <Fact>
+    Public Sub Options_OkListsTheFolderItPutsInUse()
+        Ui.Run(Sub()
+                   Dim window = Ui.Main
+                   SelectedFolderOption = MakeFolder("option logos", "Bears.png", "Cubs.png")
+                   SelectedSaveFolderOption = SelectedFolderOption
+                   Folders.Open(MakeFolder("Team2", "Mets.png", "Rays.png", "Twins.png"))
+                   Ui.Answer(Ui.Press("OK"))
+                   window.ToolStripMenuItem3.PerformClick()
+                   Assert.Equal(SelectedFolderOption, SelectedFolder)
+                   Dim listed = window.ListView1.Items.Cast(Of ListViewItem).Select(Function(item) item.Text).OrderBy(Function(name) name)
+                   Assert.Equal({"Bears.png", "Cubs.png"}, listed)
+                   Pick(1)
+                   Assert.Equal(Path.GetFileNameWithoutExtension(window.ListView1.Items(1).Text), window.txtOriginalFilename.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Options_OkSavesAndFallsBackToTheDefaults()
         Ui.Run(Sub()
                    Dim window = Ui.Main

@@ -77,6 +77,7 @@ Public Class StartAndFolderTests
                    window.btnLoadImage.PerformClick()
                    Assert.Equal(1, window.ListView1.Items.Count)
                    Assert.Equal("Blue Jays", window.txtOriginalFilename.Text)
+                   Assert.Equal("Blue_Jays_000000_ffffff.png", window.txtNewTeamName.Text)
                    Assert.Equal(New Size(150, 50), curLogoSave.Size)
                End Sub)
     End Sub
