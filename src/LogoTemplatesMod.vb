@@ -772,6 +772,7 @@ Module LogoTemplatesMod
 
         BrushColor1.Dispose()
         BrushColor2.Dispose()
+        BrushColor3.Dispose()
         g.Dispose()
 
     End Sub
@@ -970,6 +971,7 @@ Module LogoTemplatesMod
 
         BrushColor1.Dispose()
         BrushColor2.Dispose()
+        BrushColor3.Dispose()
         g.Dispose()
 
     End Sub
@@ -1407,6 +1409,7 @@ Module LogoTemplatesMod
 
         BrushColor1.Dispose()
         BrushColor2.Dispose()
+        BrushColor3.Dispose()
         g.Dispose()
 
     End Sub
@@ -1548,6 +1551,7 @@ Module LogoTemplatesMod
 
         BrushColor1.Dispose()
         BrushColor2.Dispose()
+        BrushColor3.Dispose()
         g.Dispose()
 
     End Sub
@@ -1976,6 +1980,7 @@ Module LogoTemplatesMod
 
         BrushColor1.Dispose()
         BrushColor2.Dispose()
+        BrushColor3.Dispose()
         g.Dispose()
 
     End Sub
@@ -2115,6 +2120,7 @@ Module LogoTemplatesMod
 
         BrushColor1.Dispose()
         BrushColor2.Dispose()
+        BrushColor3.Dispose()
         g.Dispose()
 
     End Sub
@@ -2570,6 +2576,7 @@ Module LogoTemplatesMod
 
         BrushColor1.Dispose()
         BrushColor2.Dispose()
+        BrushColor3.Dispose()
         g.Dispose()
 
     End Sub
@@ -2721,6 +2728,7 @@ Module LogoTemplatesMod
 
         BrushColor1.Dispose()
         BrushColor2.Dispose()
+        BrushColor3.Dispose()
         g.Dispose()
 
     End Sub
@@ -2928,6 +2936,7 @@ Module LogoTemplatesMod
 
         BrushColor1.Dispose()
         BrushColor2.Dispose()
+        BrushColor3.Dispose()
         g.Dispose()
 
     End Sub
@@ -3134,6 +3143,7 @@ Module LogoTemplatesMod
 
         BrushColor1.Dispose()
         BrushColor2.Dispose()
+        BrushColor3.Dispose()
         g.Dispose()
 
     End Sub
@@ -3337,6 +3347,7 @@ Module LogoTemplatesMod
 
         BrushColor1.Dispose()
         BrushColor2.Dispose()
+        BrushColor3.Dispose()
         g.Dispose()
 
     End Sub
@@ -3538,6 +3549,7 @@ Module LogoTemplatesMod
 
         BrushColor1.Dispose()
         BrushColor2.Dispose()
+        BrushColor3.Dispose()
         g.Dispose()
 
     End Sub

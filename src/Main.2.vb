@@ -131,11 +131,11 @@ Partial Public Class Main
         Color1 = "636c87"
         Color2 = "ad0009"
         Color3 = "06101c"
-        Color4 = "3f4556"
+        Color4 = "484f62"
         Color5 = "ffffff"
         Color6 = "6c0005"
         Color7 = "06101c"
-        Color8 = "3f4556"
+        Color8 = "484f62"
         Color9 = "ffffff"
 
         'set color controls

@@ -332,6 +332,8 @@ Partial Public Class Main
     '=========================================================================================== 
     ' RGB input handling - Red 1
     Private Sub txtRed1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRed1.TextChanged
+        ' An emptied box leaves the colour as it is until a digit is typed.
+        If txtRed1.Text = "" Then Exit Sub
         Dim int_removed As Int32
         Dim str_input As String = txtRed1.Text
         Dim int_cursorDelta As Integer = txtRed1.SelectionStart
@@ -363,6 +365,7 @@ Partial Public Class Main
     '=========================================================================================== 
     ' RGB input handling - Red 2
     Private Sub txtRed2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRed2.TextChanged
+        If txtRed2.Text = "" Then Exit Sub
         Dim int_removed As Int32
         Dim str_input As String = txtRed2.Text
         Dim int_cursorDelta As Integer = txtRed2.SelectionStart
@@ -389,6 +392,7 @@ Partial Public Class Main
     '===========================================================================================
     ' RGB input handling - Green 1
     Private Sub txtGreen1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtGreen1.TextChanged
+        If txtGreen1.Text = "" Then Exit Sub
         Dim int_removed As Int32
         Dim str_input As String = txtGreen1.Text
         Dim int_cursorDelta As Integer = txtGreen1.SelectionStart
@@ -415,6 +419,7 @@ Partial Public Class Main
     '=========================================================================================== 
     ' RGB input handling - Green 2
     Private Sub txtGreen2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtGreen2.TextChanged
+        If txtGreen2.Text = "" Then Exit Sub
         Dim int_removed As Int32
         Dim str_input As String = txtGreen2.Text
         Dim int_cursorDelta As Integer = txtGreen2.SelectionStart
@@ -439,6 +444,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub txtBlue1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBlue1.TextChanged
+        If txtBlue1.Text = "" Then Exit Sub
         Dim int_removed As Int32
         Dim str_input As String = txtBlue1.Text
         Dim int_cursorDelta As Integer = txtBlue1.SelectionStart
@@ -465,6 +471,7 @@ Partial Public Class Main
     '=========================================================================================== 
     ' RGB input handling - Blue 2
     Private Sub txtBlue2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBlue2.TextChanged
+        If txtBlue2.Text = "" Then Exit Sub
         Dim int_removed As Int32
         Dim str_input As String = txtBlue2.Text
         Dim int_cursorDelta As Integer = txtBlue2.SelectionStart

@@ -251,7 +251,7 @@ Partial Public Class Main
             ' positive angles run clockwise; for example, π/2 lands on the right-hand side.
             Dim y = CSng(-distanceFromCentreToBaseOfText * Math.Cos(radiansToTextStart))
 
-            Using characterPath As New GraphicsPath()
+            Using characterPath As New GraphicsPath(), outline2Pen As New Pen(c5, FontOutlineSize2), outline1Pen As New Pen(c4, FontOutlineSize1)
                 characterPath.AddString( _
                     character.ToString(), _
                     font.FontFamily, _
@@ -275,8 +275,8 @@ Partial Public Class Main
                 ' This is drawn only when the second outline adds width beyond the first. The
                 ' wider pen goes down first so the narrower one and the fill paint over its inner
                 ' part.
-                If FontOutlineSize2 > FontOutlineSize1 Then graphics.DrawPath(New Pen(c5, FontOutlineSize2), characterPath)
-                If FontOutlineSize1 > 0 Then graphics.DrawPath(New Pen(c4, FontOutlineSize1), characterPath)
+                If FontOutlineSize2 > FontOutlineSize1 Then graphics.DrawPath(outline2Pen, characterPath)
+                If FontOutlineSize1 > 0 Then graphics.DrawPath(outline1Pen, characterPath)
                 graphics.FillPath(brush, characterPath)
             End Using
 
@@ -319,7 +319,7 @@ Partial Public Class Main
             Dim x = CSng(distanceFromCentreToBaseOfText * Math.Sin(radiansToTextStart))
             Dim y = CSng(-distanceFromCentreToBaseOfText * Math.Cos(radiansToTextStart))
 
-            Using characterPath As New GraphicsPath()
+            Using characterPath As New GraphicsPath(), outline2Pen As New Pen(c9, FontOutlineSize2_2), outline1Pen As New Pen(c8, FontOutlineSize1_2)
                 characterPath.AddString( _
                     character.ToString(), _
                     font.FontFamily, _
@@ -339,8 +339,8 @@ Partial Public Class Main
                 matrix.Translate(-characterBounds.Width / 2, -textHeight)
 
                 characterPath.Transform(matrix)
-                If FontOutlineSize2_2 > FontOutlineSize1_2 Then graphics.DrawPath(New Pen(c9, FontOutlineSize2_2), characterPath)
-                If FontOutlineSize1_2 > 0 Then graphics.DrawPath(New Pen(c8, FontOutlineSize1_2), characterPath)
+                If FontOutlineSize2_2 > FontOutlineSize1_2 Then graphics.DrawPath(outline2Pen, characterPath)
+                If FontOutlineSize1_2 > 0 Then graphics.DrawPath(outline1Pen, characterPath)
                 graphics.FillPath(brush, characterPath)
             End Using
 

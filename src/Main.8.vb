@@ -431,14 +431,15 @@ Module modFileIO
 
                         Case Xml.XmlNodeType.Element
                             If objXmlReader.Name = "Selected_Folder" Then
-                                ' ReadInnerXml moves the reader past this element, so the next
+                                ' ReadElementContentAsString unescapes the text (an "&" in a
+                                ' path) and moves the reader past this element, so the next
                                 ' Read continues after it.
-                                SelectedFolderOption = (objXmlReader.ReadInnerXml.ToString)
+                                SelectedFolderOption = (objXmlReader.ReadElementContentAsString)
                                 SelectedFolder = SelectedFolderOption
                             End If
 
                             If objXmlReader.Name = "Save_Folder" Then
-                                SelectedSaveFolderOption = (objXmlReader.ReadInnerXml.ToString)
+                                SelectedSaveFolderOption = (objXmlReader.ReadElementContentAsString)
                                 SelectedSaveFolder = SelectedSaveFolderOption
                             End If
 
@@ -517,7 +518,13 @@ Module modFileIO
                     ' The loop index x is the position in ImageList1, which was cleared above, so
                     ' each item's image index matches its thumbnail. Thumbnails are forced to
                     ' 68x68 whatever the source aspect ratio.
-                    Dim LogoImage As Image = Image.FromFile(fi.FullName).GetThumbnailImage(68, 68, Nothing, Nothing)
+                    Dim LogoImage As Image
+                    Try
+                        LogoImage = Image.FromFile(fi.FullName).GetThumbnailImage(68, 68, Nothing, Nothing)
+                    Catch ex As Exception
+                        ' A file that cannot be read as a picture is left out, and the rest are listed.
+                        Continue For
+                    End Try
                     Main.ImageList1.Images.Add(LogoImage)
                     Main.ListView1.Items.Add(fi.Name, x)
                     x += 1

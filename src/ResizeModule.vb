@@ -191,6 +191,8 @@ Module ResizeModule
 
         ' Draw passed in image onto graphics object.
         g.DrawImage(b, New Point(0, 0))
+        g.Dispose()
+        b.Dispose()
 
         Return returnBitmap
 
@@ -223,6 +225,7 @@ Module ResizeModule
         Dim ImageRectangle As New Rectangle(CInt(WidthDifference / 2), CInt(HeightDifference / 2), OrignalImage.Size.Width, OrignalImage.Size.Height)
         g.PageUnit = GraphicsUnit.Pixel
         g.DrawImage(OrignalImage, ImageRectangle)
+        g.Dispose()
 
         Return CenteredImage
     End Function
@@ -367,7 +370,7 @@ Module ResizeModule
             Next y
 
             ' Store coordinates in rect var
-            rect = Rectangle.FromLTRB(smalestX - 1, smalestY - 1, largestX + 1, largestY + 1)
+            rect = Rectangle.FromLTRB(smalestX - 1, smalestY - 1, largestX + 2, largestY + 2)
         Finally
             ' This runs on the early return and on errors too. It must happen before source is
             ' drawn from below.

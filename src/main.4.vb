@@ -58,15 +58,22 @@ Partial Public Class Main
         OpenFileDialog1.FileName = ""
         ' Any dialog result other than Cancel loads the chosen file.
         If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
+            Dim logo As Image
+            Dim thumb As Image
+            Try
+                Using originalImage As System.IO.Stream = System.IO.File.OpenRead(OpenFileDialog1.FileName)
+                    ' Copied out of the stream, which is closed next.
+                    logo = New Bitmap(Image.FromStream(originalImage))
+                End Using
+            Catch ex As Exception
+                ' A file that cannot be read as a picture leaves the list and the logo as they were.
+                MsgBox(ex.Message)
+                Exit Sub
+            End Try
             ListView1.Clear()
             ImageList1.Images.Clear()
 
-            Dim logo As Image
-            Dim thumb As Image
-            Using originalImage As System.IO.Stream = System.IO.File.OpenRead(OpenFileDialog1.FileName)
-                logo = Image.FromStream(originalImage)
-            End Using
-            thumb = Image.FromFile(OpenFileDialog1.FileName).GetThumbnailImage(75, 75, Nothing, Nothing)
+            thumb = logo.GetThumbnailImage(75, 75, Nothing, Nothing)
 
             ImageList1.Images.Add(thumb)
             ListView1.Items.Add(OpenFileDialog1.SafeFileName, 0)

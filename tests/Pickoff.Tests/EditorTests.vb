@@ -45,6 +45,12 @@ Public Class EditorTests
                    Assert.Equal("150", window.txtGreen1.Text)
                    Assert.Contains("Invalid value", Ui.Seen(1))
                    Assert.Equal("ff96ff", window.txtHex1.Text)
+                   For Each box In {window.txtRed1, window.txtGreen1, window.txtBlue1, window.txtRed2, window.txtGreen2, window.txtBlue2}
+                       box.Text = ""
+                   Next
+                   Assert.Equal("ff96ff", window.txtHex1.Text)
+                   window.txtRed1.Text = "7"
+                   Assert.Equal("0796ff", window.txtHex1.Text)
                End Sub)
     End Sub
 
@@ -164,9 +170,9 @@ Public Class EditorTests
                    Mouse(window.pbNewLogo, "OnMouseDown", 75, 75)
                    Mouse(window.pbNewLogo, "OnMouseMove", 85, 70)
                    Mouse(window.pbNewLogo, "OnMouseUp", 85, 70)
-                   Assert.Equal(New Point(25, 50), logoLocation.Location)
+                   Assert.Equal(New Point(25, 49), logoLocation.Location)
                    Mouse(window.pbNewLogo, "OnMouseMove", 300, 300)
-                   Assert.Equal(New Point(25, 50), logoLocation.Location)
+                   Assert.Equal(New Point(25, 49), logoLocation.Location)
                    window.Slider1.Value = 120
                    Mouse(window.pbNewLogo, "OnMouseMove", 80, 75)
                    Wheel(window.Slider1, 120)

@@ -40,12 +40,14 @@ Public Class StartAndFolderTests
         Ui.Run(Sub()
                    Dim window = Ui.Main
                    Dim folder As String = MakeFolder("Select Me", "One.png", "Two.jpg", "notes.txt")
+                   File.WriteAllText(folder & "Broken.png", "not a picture")
                    fileDialog.SelectedPath = folder.TrimEnd("/"c)
                    Ui.Answer(Ui.Press("OK"))
                    window.btnSelectFolder.PerformClick()
                    Assert.Equal(2, window.ListView1.Items.Count)
                    Assert.True(window.ListView1.Items(0).Selected)
                    Assert.Equal("1 of 2 Image(s)", window.ToolStripStatusLabel2.Text)
+                   Assert.False(window.ToolStripProgressBar1.Visible)
                    Assert.True(window.rdoSimple.Enabled)
                End Sub)
     End Sub
@@ -68,18 +70,30 @@ Public Class StartAndFolderTests
         Ui.Run(Sub()
                    Dim window = Ui.Main
                    Folders.Open(MakeFolder("two", "a.png", "b.png"))
-                   Dim picture As String = MakeFolder("loaded", "Blue Jays.png") & "Blue Jays.png"
-                   Ui.Answer(Sub(dialog)
-                                 dialog.Controls.OfType(Of ComboBox)().First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = picture
-                                 ' Mono's file view makes its thumbnails first, as it does before a user can click.
-                                 Ui.Later(1500, Sub() Ui.Press("Open")(dialog))
-                             End Sub)
-                   window.btnLoadImage.PerformClick()
+                   Dim folder As String = MakeFolder("loaded", "Blue Jays.png")
+                   File.WriteAllText(folder & "Broken.png", "not a picture")
+                   Load(folder & "Blue Jays.png")
                    Assert.Equal(1, window.ListView1.Items.Count)
                    Assert.Equal("Blue Jays", window.txtOriginalFilename.Text)
                    Assert.Equal("Blue_Jays_000000_ffffff.png", window.txtNewTeamName.Text)
-                   Assert.Equal(New Size(150, 50), curLogoSave.Size)
+                   Assert.Equal(New Size(150, 51), curLogoSave.Size)
+                   Load(folder & "Broken.png", Ui.Press("OK"))
+                   Assert.Equal("Blue Jays.png", window.ListView1.Items(0).Text)
+                   Assert.Equal("Blue Jays", window.txtOriginalFilename.Text)
                End Sub)
+    End Sub
+
+    ''' <summary>Loads a picture through Load Image and its file dialog, answering the dialogs after it.</summary>
+    Private Shared Sub Load(picture As String, ParamArray after() As Action(Of Form))
+        ' Mono shows the same dialog window again, so the watcher must first see it closed.
+        Ui.Pump(300)
+        Ui.Answer(Sub(dialog)
+                      dialog.Controls.OfType(Of ComboBox)().First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = picture
+                      ' Mono's file view makes its thumbnails first, as it does before a user can click.
+                      Ui.Later(1500, Sub() Ui.Press("Open")(dialog))
+                  End Sub)
+        Ui.Answer(after)
+        Ui.Main.btnLoadImage.PerformClick()
     End Sub
 
     <Fact>
@@ -92,7 +106,7 @@ Public Class StartAndFolderTests
                    Assert.Equal("Red Sox", window.txtOriginalFilename.Text)
                    Assert.Equal("Red_Sox_000000_ffffff.png", window.txtNewTeamName.Text)
                    Assert.Equal(other + 1 & " of 2 Image(s)", window.ToolStripStatusLabel2.Text)
-                   Assert.Equal(New Size(120, 40), curLogo.Size)
+                   Assert.Equal(New Size(120, 41), curLogo.Size)
                End Sub)
     End Sub
 
