@@ -85,8 +85,6 @@ Public Class StartAndFolderTests
 
     ''' <summary>Loads a picture through Load Image and its file dialog, answering the dialogs after it.</summary>
     Private Shared Sub Load(picture As String, ParamArray after() As Action(Of Form))
-        ' Mono shows the same dialog window again, so the watcher must first see it closed.
-        Ui.Pump(300)
         Ui.Answer(Sub(dialog)
                       dialog.Controls.OfType(Of ComboBox)().First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = picture
                       ' Mono's file view makes its thumbnails first, as it does before a user can click.

@@ -88,6 +88,8 @@ Friend Module Ui
 
     ''' <summary>The next dialogs to open are answered by these, one each, in turn.</summary>
     Sub Answer(ParamArray handlers() As Action(Of Form))
+        ' Mono shows some dialog windows again, so those closed since the last tick count as new.
+        answered.RemoveAll(Function(dialog) Not dialog.Visible)
         For Each handler In handlers
             answers.Enqueue(handler)
         Next
