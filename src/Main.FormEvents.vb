@@ -6,7 +6,6 @@ Imports System.Drawing.Imaging
 Imports System.Media
 Imports ComponentFactory.Krypton.Toolkit
 Imports ColorPickerLib
-Imports BitmapModule
 Imports AutoUpdaterDotNET
 
 Partial Public Class Main
@@ -62,7 +61,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Main_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         ' Only closes started by the user are confirmed; closes from Windows shutdown or code skip
         ' the dialog.
@@ -72,17 +71,12 @@ Partial Public Class Main
             KryptonTaskDialog.WindowTitle = "Confirm Exit"
             KryptonTaskDialog.MainInstruction = "Exiting Pickoff"
             KryptonTaskDialog.Content = "Are you sure you want to exit?"
-            ' Enum.Parse accepts a numeric string, so this picks the MessageBoxIcon member whose
-            ' value is 32.
-            KryptonTaskDialog.Icon = CType(System.Enum.Parse(GetType(System.Windows.Forms.MessageBoxIcon), CStr(32)), System.Windows.Forms.MessageBoxIcon)
+            KryptonTaskDialog.Icon = MessageBoxIcon.Question
             KryptonTaskDialog.CheckboxText = "Don't ask me this again."
             KryptonTaskDialog.CommonButtons = TaskDialogButtons.Yes Or TaskDialogButtons.No
 
-            'Show the dialog and store the result.
-            Dim krr As Integer = KryptonTaskDialog.ShowDialog(Me)
-
-            'React to the result.
-            If krr = DialogResult.Yes Then
+            'Show the dialog and react to the result.
+            If KryptonTaskDialog.ShowDialog(Me) = DialogResult.Yes Then
 
                 ' A ticked box turns the prompt off; an unticked one switches it back on.
                 If KryptonTaskDialog.CheckboxState Then
