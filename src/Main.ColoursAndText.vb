@@ -7,13 +7,10 @@ Imports Pickoff.modFileIO
 Partial Public Class Main
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-#Region "Code Added to Main"
-
     ''' <summary>
-    ''' Turns the list position into the pattern number that LogoStyle draws. The list order does
-    ''' not follow the pattern numbers, so items must be added or moved here together with the list.
-    ''' Positions 2 and 21 both give "4". Any index not listed, such as -1, leaves selPattern as it
-    ''' was.
+    ''' Turns the list position into the HatchStyle that LogoStyle draws, which selPattern keeps as
+    ''' its number. Items must be added or moved here together with the list. Cross and LargeGrid
+    ''' are the same style, 4. Any index not listed, such as -1, leaves selPattern as it was.
     ''' </summary>
     Private Sub cboPatterns_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPatterns.SelectedIndexChanged
         Select Case cboPatterns.SelectedIndex
@@ -21,113 +18,113 @@ Partial Public Class Main
             Case 0
                 selPattern = "None"
             Case 1
-                selPattern = CStr(3)
+                selPattern = HatchStyle.BackwardDiagonal
             Case 2
-                selPattern = CStr(4)
+                selPattern = HatchStyle.Cross
             Case 3
-                selPattern = CStr(20)
+                selPattern = HatchStyle.DarkDownwardDiagonal
             Case 4
-                selPattern = CStr(29)
+                selPattern = HatchStyle.DarkHorizontal
             Case 5
-                selPattern = CStr(21)
+                selPattern = HatchStyle.DarkUpwardDiagonal
             Case 6
-                selPattern = CStr(28)
+                selPattern = HatchStyle.DarkVertical
             Case 7
-                selPattern = CStr(30)
+                selPattern = HatchStyle.DashedDownwardDiagonal
             Case 8
-                selPattern = CStr(32)
+                selPattern = HatchStyle.DashedHorizontal
             Case 9
-                selPattern = CStr(31)
+                selPattern = HatchStyle.DashedUpwardDiagonal
             Case 10
-                selPattern = CStr(33)
+                selPattern = HatchStyle.DashedVertical
             Case 11
-                selPattern = CStr(38)
+                selPattern = HatchStyle.DiagonalBrick
             Case 12
-                selPattern = CStr(5)
+                selPattern = HatchStyle.DiagonalCross
             Case 13
-                selPattern = CStr(42)
+                selPattern = HatchStyle.Divot
             Case 14
-                selPattern = CStr(44)
+                selPattern = HatchStyle.DottedDiamond
             Case 15
-                selPattern = CStr(43)
+                selPattern = HatchStyle.DottedGrid
             Case 16
-                selPattern = CStr(2)
+                selPattern = HatchStyle.ForwardDiagonal
             Case 17
-                selPattern = CStr(0)
+                selPattern = HatchStyle.Horizontal
             Case 18
-                selPattern = CStr(39)
+                selPattern = HatchStyle.HorizontalBrick
             Case 19
-                selPattern = CStr(50)
+                selPattern = HatchStyle.LargeCheckerBoard
             Case 20
-                selPattern = CStr(35)
+                selPattern = HatchStyle.LargeConfetti
             Case 21
-                selPattern = CStr(4)
+                selPattern = HatchStyle.LargeGrid
             Case 22
-                selPattern = CStr(18)
+                selPattern = HatchStyle.LightDownwardDiagonal
             Case 23
-                selPattern = CStr(25)
+                selPattern = HatchStyle.LightHorizontal
             Case 24
-                selPattern = CStr(19)
+                selPattern = HatchStyle.LightUpwardDiagonal
             Case 25
-                selPattern = CStr(24)
+                selPattern = HatchStyle.LightVertical
             Case 26
-                selPattern = CStr(27)
+                selPattern = HatchStyle.NarrowHorizontal
             Case 27
-                selPattern = CStr(26)
+                selPattern = HatchStyle.NarrowVertical
             Case 28
-                selPattern = CStr(51)
+                selPattern = HatchStyle.OutlinedDiamond
             Case 29
-                selPattern = CStr(6)
+                selPattern = HatchStyle.Percent05
             Case 30
-                selPattern = CStr(7)
+                selPattern = HatchStyle.Percent10
             Case 31
-                selPattern = CStr(8)
+                selPattern = HatchStyle.Percent20
             Case 32
-                selPattern = CStr(9)
+                selPattern = HatchStyle.Percent25
             Case 33
-                selPattern = CStr(10)
+                selPattern = HatchStyle.Percent30
             Case 34
-                selPattern = CStr(11)
+                selPattern = HatchStyle.Percent40
             Case 35
-                selPattern = CStr(12)
+                selPattern = HatchStyle.Percent50
             Case 36
-                selPattern = CStr(13)
+                selPattern = HatchStyle.Percent60
             Case 37
-                selPattern = CStr(14)
+                selPattern = HatchStyle.Percent70
             Case 38
-                selPattern = CStr(15)
+                selPattern = HatchStyle.Percent75
             Case 39
-                selPattern = CStr(16)
+                selPattern = HatchStyle.Percent80
             Case 40
-                selPattern = CStr(17)
+                selPattern = HatchStyle.Percent90
             Case 41
-                selPattern = CStr(41)
+                selPattern = HatchStyle.Plaid
             Case 42
-                selPattern = CStr(45)
+                selPattern = HatchStyle.Shingle
             Case 43
-                selPattern = CStr(49)
+                selPattern = HatchStyle.SmallCheckerBoard
             Case 44
-                selPattern = CStr(34)
+                selPattern = HatchStyle.SmallConfetti
             Case 45
-                selPattern = CStr(48)
+                selPattern = HatchStyle.SmallGrid
             Case 46
-                selPattern = CStr(52)
+                selPattern = HatchStyle.SolidDiamond
             Case 47
-                selPattern = CStr(47)
+                selPattern = HatchStyle.Sphere
             Case 48
-                selPattern = CStr(46)
+                selPattern = HatchStyle.Trellis
             Case 49
-                selPattern = CStr(1)
+                selPattern = HatchStyle.Vertical
             Case 50
-                selPattern = CStr(37)
+                selPattern = HatchStyle.Wave
             Case 51
-                selPattern = CStr(40)
+                selPattern = HatchStyle.Weave
             Case 52
-                selPattern = CStr(22)
+                selPattern = HatchStyle.WideDownwardDiagonal
             Case 53
-                selPattern = CStr(23)
+                selPattern = HatchStyle.WideUpwardDiagonal
             Case 54
-                selPattern = CStr(36)
+                selPattern = HatchStyle.ZigZag
 
 
         End Select
@@ -591,6 +588,5 @@ Partial Public Class Main
 
         path.Dispose()
     End Sub
-#End Region
 
 End Class
