@@ -130,12 +130,8 @@ Partial Public Class Main
             sBlue = Hex(sColor.B)
         End If
 
-        Dim sHex As String
-        sHex = sRed + sGreen + sBlue
         ' Lowercase to match the literal defaults such as "ffffff" in SetAllControls.
-        sHex = sHex.ToLower
-
-        Return sHex
+        Return (sRed + sGreen + sBlue).ToLower
 
     End Function
 
@@ -464,7 +460,7 @@ Partial Public Class Main
     End Sub
 #Region "PictureBox Mouse"
 
-    Private Sub picCanvas_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbNewLogo.MouseDown
+    Private Sub pbNewLogo_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbNewLogo.MouseDown
 
         If fromImage Then
             ' The offset keeps the grab point fixed relative to the corner: corner X 50 and mouse
@@ -571,7 +567,7 @@ Partial Public Class Main
     ''' The If chain is ordered, so the logo image beats the top text, which beats the bottom text,
     ''' when several drags are active at once.
     ''' </summary>
-    Private Sub picCanvas_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbNewLogo.MouseMove
+    Private Sub pbNewLogo_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbNewLogo.MouseMove
         ' See if we are dragging.
         If Dragging Then
             ' We are dragging. Move the object.

@@ -357,7 +357,6 @@ Partial Public Class Main
         ' width. A value of 13 leaves widths unchanged, 5 removes 8 px per glyph, and values above
         ' 13 widen the spacing.
         Dim OffSet As Integer = CInt(nudLetterSpacing.Value - (nudLetterSpacing.Value * 2) + 13) 'offset on bottom is 13, Needs to be 13
-        Dim sizeOfSpaces = graphics.MeasureString(" ", font, New PointF, StringFormat.GenericDefault).Width - OffSet
 
         ' Select is lazy; the widths are measured only when the caller calls ToArray, while the
         ' Graphics is still in use. GenericTypographic leaves out the padding that MeasureString
@@ -369,7 +368,6 @@ Partial Public Class Main
         ' On the bottom arc the spinner value itself is subtracted, so here a larger value
         ' tightens the spacing. This is the opposite direction from the top arc.
         Dim OffSet As Integer = CInt(nudLetterSpacing2.Value)
-        Dim sizeOfSpaces = graphics.MeasureString(" ", font, New PointF, StringFormat.GenericDefault).Width
 
         Return text.Select(Function(c) graphics.MeasureString(c.ToString(), font, New PointF, StringFormat.GenericTypographic).Width - OffSet)
     End Function

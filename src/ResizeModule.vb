@@ -187,7 +187,7 @@ Module ResizeModule
         g.RotateTransform(angle)
 
         ' Move image back.
-        g.TranslateTransform(-CSng(b.Width) / 2.0F, -CSng(b.Height) / 2.0F)
+        g.TranslateTransform(-b.Width / 2.0F, -b.Height / 2.0F)
 
         ' Draw passed in image onto graphics object.
         g.DrawImage(b, New Point(0, 0))
@@ -246,11 +246,11 @@ Module ResizeModule
         Dim UpperLeft As New PointF((-centerXCos + centerYSin), (-centerXSin - centerYCos))
         Dim BottomRight As New PointF((centerXCos - centerYSin), (centerXSin + centerYCos))
         Dim BottomLeft As New PointF((-centerXCos - centerYSin), (-centerXSin + centerYCos))
-        Dim MiX As Single = Math.Min(Math.Min(BottomLeft.X, UpperRight.X), Math.Min(BottomRight.X, UpperLeft.X))
-        Dim Mix2 As Single = Math.Max(Math.Max(BottomLeft.X, UpperRight.X), Math.Max(BottomRight.X, UpperLeft.X))
-        Dim MiY As Single = Math.Min(Math.Min(BottomLeft.Y, UpperRight.Y), Math.Min(BottomRight.Y, UpperLeft.Y))
-        Dim MiY2 As Single = Math.Max(Math.Max(BottomLeft.Y, UpperRight.Y), Math.Max(BottomRight.Y, UpperLeft.Y))
-        Return New Rectangle With {.Height = CInt(MiY2 - MiY), .Width = CInt(Mix2 - MiX)}
+        Dim minX As Single = Math.Min(Math.Min(BottomLeft.X, UpperRight.X), Math.Min(BottomRight.X, UpperLeft.X))
+        Dim maxX As Single = Math.Max(Math.Max(BottomLeft.X, UpperRight.X), Math.Max(BottomRight.X, UpperLeft.X))
+        Dim minY As Single = Math.Min(Math.Min(BottomLeft.Y, UpperRight.Y), Math.Min(BottomRight.Y, UpperLeft.Y))
+        Dim maxY As Single = Math.Max(Math.Max(BottomLeft.Y, UpperRight.Y), Math.Max(BottomRight.Y, UpperLeft.Y))
+        Return New Rectangle With {.Height = CInt(maxY - minY), .Width = CInt(maxX - minX)}
 
     End Function
 

@@ -152,11 +152,11 @@ Module modFileIO
                             If objXmlReader.Name = "Confirm_Exit" Then
                                 ' CBool accepts "True", "False" or numeric text; any other text
                                 ' makes it throw.
-                                ConfirmExit = CBool(objXmlReader.ReadInnerXml.ToString)
+                                ConfirmExit = CBool(objXmlReader.ReadInnerXml)
                             End If
 
                             If objXmlReader.Name = "AutoUpdateOn" Then
-                                AutoUpdateOn = CBool(objXmlReader.ReadInnerXml.ToString)
+                                AutoUpdateOn = CBool(objXmlReader.ReadInnerXml)
                             End If
 
                     End Select
@@ -178,14 +178,14 @@ Module modFileIO
 
                 ' All four GetFiles calls always run, because And does not short-circuit. If none
                 ' of them finds an image, the built-in picture is shown and the list is emptied.
-                If System.IO.Directory.GetFiles(SelectedFolder.ToString, "*.png").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder.ToString, "*.jpg").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder.ToString, "*.gif").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder.ToString, "*.bmp").Length = 0 Then
+                If System.IO.Directory.GetFiles(SelectedFolder, "*.png").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder, "*.jpg").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder, "*.gif").Length = 0 And System.IO.Directory.GetFiles(SelectedFolder, "*.bmp").Length = 0 Then
                     originalLogo1 = My.Resources.Pickoff
 
                     ' Both variables refer to the same Bitmap at this point.
                     originalLogo1Save = originalLogo1
                     scaleImage(originalLogo1Save, 0)
 
-                    Main.pbOriginalLogo.Image = CType(originalLogo1Save, Image)
+                    Main.pbOriginalLogo.Image = originalLogo1Save
 
                     If fromImage Then
                         originalLogo1 = TrimBitmap(originalLogo1)
@@ -201,7 +201,7 @@ Module modFileIO
                 Dim x As Integer = 0
 
                 ' This will allow only those with the selected file extensions to be imported
-                Dim fileInfos = di.GetFiles().Where(Function(fi) fi.Extension.ToString.ToLower = ".png" OrElse fi.Extension.ToString.ToLower = ".jpg" OrElse fi.Extension.ToString.ToLower = ".gif" OrElse fi.Extension.ToString.ToLower = ".bmp").ToArray
+                Dim fileInfos = di.GetFiles().Where(Function(fi) fi.Extension.ToLower = ".png" OrElse fi.Extension.ToLower = ".jpg" OrElse fi.Extension.ToLower = ".gif" OrElse fi.Extension.ToLower = ".bmp").ToArray
 
                 ' Clear the listview within the Main Form of any items
                 ' This is only required when you want to repopulate the listview control. 
