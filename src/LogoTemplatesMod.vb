@@ -139,8 +139,6 @@ Module LogoTemplatesMod
 
         '   Set smoothing mode for graphics
         '   with transparent background.
-        Dim gr_path As New GraphicsPath
-
         ' Each brush is built from R, G and B only, so any alpha in c2, c1 or c6 is dropped and
         ' every band is fully opaque and hides the band under it. Note the crossing: BrushColor1
         ' takes c2 and BrushColor2 takes c1. The outer rim is therefore c2 and the centre c1.
@@ -356,8 +354,6 @@ Module LogoTemplatesMod
         If Main.chkShowGrid.Checked Then
             g.DrawImage(grid, 0, 0, 150, 150)
         End If
-
-        gr_path.Dispose()
 
         ' The brushes are disposed only after the last fill that uses them. The module fields keep
         ' pointing at the disposed brushes until the next paint routine reassigns them, so
@@ -3568,8 +3564,6 @@ Module LogoTemplatesMod
         '   Set smoothing mode for graphics
         '   with transparent background.
 
-        Dim gr_path As New GraphicsPath
-
         BrushColor1 = New SolidBrush(Color.FromArgb(c2.R, c2.G, c2.B))
         BrushColor2 = New SolidBrush(Color.FromArgb(c1.R, c1.G, c1.B))
         BrushColor3 = New SolidBrush(Color.FromArgb(c6.R, c6.G, c6.B))
@@ -3779,8 +3773,6 @@ Module LogoTemplatesMod
 
             g.DrawImage(grid, 0, 0, 150, 150)
         End If
-
-        gr_path.Dispose()
 
         BrushColor1.Dispose()
         BrushColor2.Dispose()

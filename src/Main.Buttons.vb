@@ -483,7 +483,7 @@ Partial Public Class Main
     'Eyedropper 1. *****************************************************
     '********************************************************************
 
-    Private Sub GEyeDropper1_SelectedColorChanged_1(sender As Object, CurrColor As Color) Handles GEyeDropper1.SelectedColorChanged
+    Private Sub GEyeDropper1_SelectedColorChanged(sender As Object, CurrColor As Color) Handles GEyeDropper1.SelectedColorChanged
         ColorComboBox1.SelectedColor = CurrColor
 
         txtRed1.Text = CurrColor.R
@@ -523,7 +523,7 @@ Partial Public Class Main
     '********************************************************************
     'Eyedropper 2*********************************************************
     '********************************************************************
-    Private Sub GEyeDropper2_SelectedColorChanged_1(sender As Object, CurrColor As Color) Handles GEyeDropper2.SelectedColorChanged
+    Private Sub GEyeDropper2_SelectedColorChanged(sender As Object, CurrColor As Color) Handles GEyeDropper2.SelectedColorChanged
         ColorComboBox2.SelectedColor = CurrColor
 
         txtRed2.Text = CurrColor.R

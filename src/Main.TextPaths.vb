@@ -497,9 +497,7 @@ Partial Public Class Main
         ' This skips events raised while the form is still filling its controls.
         If FormIsLoaded = False Then Exit Sub
 
-        Dim strString As String = cboTextPath.Text
-
-        Select Case strString
+        Select Case cboTextPath.Text
 
             Case "Straight"
                 selTextPath = 1
@@ -580,9 +578,7 @@ Partial Public Class Main
         ' This skips events raised while the form is still filling its controls.
         If FormIsLoaded = False Then Exit Sub
 
-        Dim strString As String = cboTextPath2.Text
-
-        Select Case strString
+        Select Case cboTextPath2.Text
 
             Case "Straight"
                 selTextPath2 = 1
